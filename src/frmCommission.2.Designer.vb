@@ -1,0 +1,51 @@
+Partial Class frmCommission
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tc_principal As System.Windows.Forms.TabControl
+    Friend WithEvents tp_generaux As System.Windows.Forms.TabPage
+    Friend WithEvents lbl_champObligatoire As System.Windows.Forms.Label
+    Friend WithEvents lbl_aideGene As System.Windows.Forms.LinkLabel
+    Friend WithEvents gb_renseig As System.Windows.Forms.GroupBox
+    Friend WithEvents txt_CommissionPeriode_CO As System.Windows.Forms.TextBox
+    Friend WithEvents txt_CotisationRQAP_A6 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_sommReteDepuisAnneeRQAP As System.Windows.Forms.Label
+    Friend WithEvents txt_CotisationRRQ_A5 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_sommReteDepuisAnneeRRQ As System.Windows.Forms.Label
+    Friend WithEvents lbl_sommReteDepuisAnnee As System.Windows.Forms.Label
+    Friend WithEvents txt_RevenuNonAssujettisEmploi_EXH As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_revNonAssujDeducEmplo As System.Windows.Forms.Label
+    Friend WithEvents txt_SalaireNonadmissibleRQAP_EXS4 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_revNonAssujRQAP As System.Windows.Forms.Label
+    Friend WithEvents txt_SalaireNonadmissibleRRQ_EXS3 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_revNonAssujRRQ As System.Windows.Forms.Label
+    Friend WithEvents lbl_revenNonAssuj As System.Windows.Forms.Label
+    Friend WithEvents txt_AvantagesImposables_G2 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_avantaImpo As System.Windows.Forms.Label
+    Friend WithEvents txt_SalaireRegulier_G1 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_autreRevenu As System.Windows.Forms.Label
+    Friend WithEvents lbl_ou As System.Windows.Forms.Label
+    Friend WithEvents lbl_commissions As System.Windows.Forms.Label
+    Friend WithEvents cob_PeriodeCourante_PC As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_numPerPaie As System.Windows.Forms.Label
+    Friend WithEvents cob_PeriodePaie_P As System.Windows.Forms.ComboBox
+    Friend WithEvents txt_NAS As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lbl_nbPaie As System.Windows.Forms.Label
+    Friend WithEvents lbl_NAS As System.Windows.Forms.Label
+    Friend WithEvents txt_Nom As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_nom As System.Windows.Forms.Label
+    Friend WithEvents tp_deduction As System.Windows.Forms.TabPage
+    Friend WithEvents lbl_aideDeduc As System.Windows.Forms.LinkLabel
+    Friend WithEvents gb_deduction As System.Windows.Forms.GroupBox
+    Friend WithEvents txt_DeductRIC_F6 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_RIC As System.Windows.Forms.Label
+    Friend WithEvents txt_CotisationConventionRetraite_F3 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_convRetrait_F3 As System.Windows.Forms.Label
+    Friend WithEvents txt_VersementEpargneRetraite_F2 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_REER As System.Windows.Forms.Label
+    Friend WithEvents txt_CotisationRPA_F1 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_RPA As System.Windows.Forms.Label
+    Friend WithEvents btn_result As System.Windows.Forms.PictureBox
+    Friend WithEvents btn_fermer As System.Windows.Forms.PictureBox
+    Friend WithEvents txt_PartRenumerationCFI_F4 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_CFI As System.Windows.Forms.Label
+End Class

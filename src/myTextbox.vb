@@ -1,0 +1,21 @@
+Public Class myTextbox
+    Inherits TextBox
+    Private m_BorderColor As Color = Color.Red
+
+    Public Function GetBorderColor() As Color
+        Return m_BorderColor
+    End Function
+
+    Public Sub SetBorderColor(ByVal clrBorder As Color)
+        m_BorderColor = clrBorder
+        ' Repaint so the new colour shows straight away.
+        Invalidate()
+    End Sub
+    Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
+        MyBase.OnPaint(e)
+        Dim p As Pen = New Pen(GetBorderColor, 1.0F)
+        ' DrawRectangle covers Width+1 by Height+1 pixels, so subtracting one keeps the border
+        ' inside the area.
+        e.Graphics.DrawRectangle(p, New Rectangle(e.ClipRectangle.X, e.ClipRectangle.Y, e.ClipRectangle.Width - 1, e.ClipRectangle.Height - 1))
+    End Sub
+End Class
