@@ -514,6 +514,22 @@ Partial Public Class frmRegulier
 
     End Function
 
+    ''' <summary>
+    ''' Valide le formulaire puis affiche la fenêtre de résultats de l'employé dans la fenêtre
+    ''' principale.
+    ''' </summary>
+    Public Sub afficherResultat()
+        If validerFormulaire(True) Then
+            Dim fenResultat As New RptResultRegulier(Me.employe, Me.DocExistant)
+            fenResultat.MdiParent = Me.MdiParent
+            ' Son Load déclenche afficherResultat(True): FenFSSFermer informe frmMain qu'une
+            ' fenêtre de résultats est ouverte.
+            AddHandler fenResultat.afficherResultat, AddressOf Me.AfficherResultatHandler
+            AddHandler fenResultat.ChangementDeFocus, AddressOf CType(Me.MdiParent, frmMain).ChangementDeFocusHandler
+            fenResultat.Show()
+        End If
+    End Sub
+
     Public Sub AfficherResultatHandler(ByVal NewValue As Boolean)
         boResultAff = NewValue
         ' The event receives the opposite of the new display value.

@@ -48,4 +48,41 @@ Partial Class frmCommission
     Friend WithEvents btn_fermer As System.Windows.Forms.PictureBox
     Friend WithEvents txt_PartRenumerationCFI_F4 As System.Windows.Forms.TextBox
     Friend WithEvents lbl_CFI As System.Windows.Forms.Label
+    Friend WithEvents txt_ImpotDebutAnnee_M As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_impotQuebec As System.Windows.Forms.Label
+    Friend WithEvents lbl_cumul As System.Windows.Forms.Label
+    Friend WithEvents lbl_PerPaie As System.Windows.Forms.Label
+    Friend WithEvents lbl_champSalaire As System.Windows.Forms.Label
+    Friend WithEvents lbl_champPerPaie As System.Windows.Forms.Label
+    Friend WithEvents lbl_champNbPerPaie As System.Windows.Forms.Label
+    Friend WithEvents lbl_champNom As System.Windows.Forms.Label
+    Friend WithEvents txt_DeducAchatTitres_F8c As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_fondAction As System.Windows.Forms.Label
+    Friend WithEvents lbl_FTQ As System.Windows.Forms.Label
+    Friend WithEvents lbl_deducEmplo As System.Windows.Forms.Label
+    Friend WithEvents txt_DeducAchatTitres_F8 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_achatTitre As System.Windows.Forms.Label
+    Friend WithEvents txt_DeductRegEloigne_F7 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_voyage As System.Windows.Forms.Label
+    Friend WithEvents txt_Etranger_F5 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_deducEtranger As System.Windows.Forms.Label
+    Friend WithEvents tp_renseigForm As System.Windows.Forms.TabPage
+    Friend WithEvents lbl_aideForm As System.Windows.Forms.LinkLabel
+    Friend WithEvents gb_RenseiForm As System.Windows.Forms.GroupBox
+    Friend WithEvents txt_DeductionLigne16_J As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_creditLigne19 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ou3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ou2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_montBase As System.Windows.Forms.Label
+    Friend WithEvents txt_DeductionLigne11_L As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_ligne11 As System.Windows.Forms.Label
+    Friend WithEvents lbl_montInscrit As System.Windows.Forms.Label
+    Friend WithEvents lbl_ligne10 As System.Windows.Forms.Label
+    Friend WithEvents tp_credit As System.Windows.Forms.TabPage
+    Friend WithEvents lbl_aideCredit As System.Windows.Forms.LinkLabel
+    Friend WithEvents gb_credit As System.Windows.Forms.GroupBox
+    Friend WithEvents lbl_deducAnnuel2 As System.Windows.Forms.Label
+    Friend WithEvents txt_DeductionAnnuelleMRQ_J1 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_creditAnnuel2 As System.Windows.Forms.Label
+    Friend WithEvents txt_CreditAnnuelMRQ_K1 As System.Windows.Forms.TextBox
 End Class

@@ -55,18 +55,17 @@ Partial Public Class frmCommission
 
     '-----------------------------------EVENEMENTs--------------------
 #Region "Déclaration des Evènement utilisé par le frmCommission"
-    Public Event FenFSSFermer As FenFSSFermerEventHandler
-    Public Event DoubleForm As DoubleFormEventHandler
-    Public Event ChangementDeFocus As ChangementDeFocusEventHandler
-    Public Event DocumentEnregistrer As DocumentEnregistrerEventHandler
-    Public Event ErreurMessage As ErreurMessageEventHandler
+    Public Event FenFSSFermer As frmRegulier.FenFSSFermerEventHandler
+    Public Event DoubleForm As frmRegulier.DoubleFormEventHandler
+    Public Event ChangementDeFocus As frmRegulier.ChangementDeFocusEventHandler
+    Public Event DocumentEnregistrer As frmRegulier.DocumentEnregistrerEventHandler
+    Public Event ErreurMessage As frmRegulier.ErreurMessageEventHandler
 #End Region
 
     '------------------------------------ATTRIBUTS--------------------
 #Region "Déclaration des Attributs du Form frmCommission"
     '**********************************ATTRIBUTS PRIVEES
     '----------Employer---------
-    Private Property employe As commission
     '----------002---------
     Private tabModif As Hashtable
     '**********************************PROPRIETES
@@ -183,7 +182,7 @@ Partial Public Class frmCommission
     Private refreshList As Boolean = False
     Private boNePasValider As Boolean = False
     Private boModeClosing As Boolean = False
-    Private forcerSuppression As Boolean = False
+    Friend forcerSuppression As Boolean = False
     ''' <summary>
     ''' Both formats are fixed to fr-CA whatever the UI culture, so separators do not follow the
     ''' language switch.

@@ -257,6 +257,7 @@ Public Class frmMain
         AddHandler ChildForm.DocumentEnregistrer, AddressOf Me.DocumentEnregistrerHandler
         AddHandler ChildForm.FenFSSFermer, AddressOf Me.fenFSSOuvertHandler
         AddHandler ChildForm.DoubleForm, AddressOf Me.DoubleFormHandler
+        AddHandler ChildForm.ErreurMessage, AddressOf Me.ErreurMessageHandler
         ChildForm.Show()
 
     End Sub
@@ -321,9 +322,9 @@ Public Class frmMain
         ' Any active window not named frmRegulier is cast to frmCommission. SaveAs is enabled only
         ' while a sheet with DocExistant is active.
         If ActiveMdiChild.Name = "frmRegulier" Then
-            fenMuletCopie = New frmCopie(CType(ActiveMdiChild, frmRegulier).emploForm)
+            fenMuletCopie = New frmCopie((CType(ActiveMdiChild, frmRegulier).emploForm))
         Else
-            fenMuletCopie = New frmCopie(CType(ActiveMdiChild, frmCommission).emploForm)
+            fenMuletCopie = New frmCopie((CType(ActiveMdiChild, frmCommission).emploForm))
         End If
 
         ' frmCopie switches the main form on and off through enabledFormPrincipal while it is
@@ -511,7 +512,7 @@ Public Class frmMain
 
                 If fenMulet.Name = "frmRegulier" Then
                     CType(fenMulet, frmRegulier).forcerSuppression = True
-                Else
+                ElseIf fenMulet.Name = "frmCommission" Then
                     CType(fenMulet, frmCommission).forcerSuppression = True
 
                 End If

@@ -24,32 +24,11 @@ Partial Public Class frmRegulier
     Private boNePasValider As Boolean = False
     Private boModeClosing As Boolean = False
     Private WithEvents employe As regulier
-    Private forcerSuppression As Boolean = False
+    Friend forcerSuppression As Boolean = False
 
     'Initialisation de CultureInfo pour êter utilisé aux endroits où
     Private entierFormat As Globalization.CultureInfo = New Globalization.CultureInfo("fr-CA")
     Private montantFormat As Globalization.CultureInfo = New Globalization.CultureInfo("fr-CA")
-
-#End Region
-
-#Region "Property"
-    Public Property DocEnregistrer() As Boolean
-        Get
-            Return _DocEnregistrer
-        End Get
-        Set(value As Boolean)
-            _DocEnregistrer = value
-        End Set
-    End Property
-
-    Public Property DocExistant() As Boolean
-        Get
-            Return _DocExistant
-        End Get
-        Set(value As Boolean)
-            _DocExistant = value
-        End Set
-    End Property
 
 #End Region
 
@@ -603,7 +582,7 @@ Partial Public Class frmRegulier
             refreshList = False
             cob_PeriodeCourante_PC.Enabled = True
 
-            If PeriodeCourante > nombrePeriode Then
+            If PeriodeCourante >= nombrePeriode Then
                 cob_PeriodeCourante_PC.SelectedIndex = -1
             Else
                 cob_PeriodeCourante_PC.SelectedIndex = PeriodeCourante

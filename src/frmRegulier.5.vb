@@ -121,6 +121,9 @@ Partial Public Class frmRegulier
         ' Items.Clear resets SelectedIndex to -1, so the choice is kept here and put back once the
         ' list is rebuilt. If nothing was selected, tindex is -1 and the list stays unselected.
         Dim tindex As Integer = cob_PeriodePaie_P.SelectedIndex
+        ' rafraichir: the list rebuild re-runs the period handlers, which would otherwise clear J, J1
+        ' and K1 (FrmRegulier.4.vb) and write the passing values to the record.
+        rafraichir = True
         cob_PeriodePaie_P.Items.Clear()
 
         ' The selection is restored by position, not by text. The keys must therefore add the same
@@ -140,6 +143,7 @@ Partial Public Class frmRegulier
         ' This is only valid while tindex is -1 or below the eleven items just added. Adding or
         ' removing a key above changes which indexes are legal.
         cob_PeriodePaie_P.SelectedIndex = tindex
+        rafraichir = False
 
         ' The checkbox text is set before loadChampNonRef, together with the other texts, so
         ' everything shown is in the new language before the layout step.

@@ -38,7 +38,7 @@ Public Class outilXML
         For Each nodeEmploye As XmlNode In xmlEmploye.DocumentElement.GetElementsByTagName("EMPLOYE")
 
             'D'abord on l'instancie la classe et on récupe le type d'employe
-            If CBool(nodeEmploye.Attributes.Item("Categorie").Value) = True Then
+            If CBool(nodeEmploye.Attributes.ItemOf("Categorie").Value) = True Then
                 empCharge = New regulier
             Else
                 empCharge = New commission
@@ -107,7 +107,7 @@ Public Class outilXML
             ' Pour chacun des noeud enfant, on verifie le nom de l'element et la sérialise dans un objet ou l'autre
             Try
                 'D'abord on l'instantie la classe et on recupe le type d'employe
-                If CBool(nodeEmploye.Attributes.Item("Categorie").Value) = True Then
+                If CBool(nodeEmploye.Attributes.ItemOf("Categorie").Value) = True Then
                     empCharge = New regulier
                 Else
                     empCharge = New commission
@@ -434,7 +434,7 @@ Public Class outilXML
                     ' no record matches.
                     If nodeEnfant.InnerText = StrNom Then
                         boExist = True
-                        If CBool(nodeEmploye.Attributes.Item("Categorie").Value) = True Then
+                        If CBool(nodeEmploye.Attributes.ItemOf("Categorie").Value) = True Then
                             TypeEmploye = "Regulier"
                         Else
                             TypeEmploye = "Commission"

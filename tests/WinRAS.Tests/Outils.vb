@@ -1,0 +1,125 @@
+''' <summary>
+''' What the tests share: a fresh profile, the main window as the program makes it (My.Forms), and
+''' answers to the modal windows that the jobs open (message boxes, dialogs), given ahead of time.
+''' </summary>
+Public Module Outils
+    ''' <summary>Texts of the message boxes shown since the last Neuf or Vider.</summary>
+    Public Messages As New List(Of String)
+    Private reponses As New Queue(Of Action(Of Form))
+    Private traitees As New HashSet(Of Form)
+    Private WithEvents minuterie As Timer
+
+    Public ReadOnly Property Dossier() As String
+        Get
+            Return IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "WinRAS_2017.01")
+        End Get
+    End Property
+
+    ''' <summary>Closes every window and empties the profile, as on a first start.</summary>
+    Public Sub Neuf()
+        Installer()
+        Fermer()
+        If IO.Directory.Exists(Dossier) Then IO.Directory.Delete(Dossier, True)
+        Vider()
+    End Sub
+
+    ''' <summary>
+    ''' The program reads the files it ships from Application.StartupPath, which under dotnet test is
+    ''' the test host's folder: they are copied there from beside WinRAS.exe.
+    ''' </summary>
+    Public Sub Installer()
+        Dim source As String = IO.Path.GetDirectoryName(GetType(frmMain).Assembly.Location)
+        For Each nom As String In New String() {"Taux.XML", "Aide_WinRAS_vf.chm", "Aide_WinRAS_va.chm"}
+            If source <> Application.StartupPath Then IO.File.Copy(IO.Path.Combine(source, nom), IO.Path.Combine(Application.StartupPath, nom), True)
+        Next
+    End Sub
+
+    ''' <summary>Reads the rate file as frmMain's constructor does, copying it at first use.</summary>
+    Public Sub ChargerTaux()
+        Installer()
+        Try
+            Taux.lireFichier()
+        Catch
+            Taux.CopieFichierTauxInit()
+            Taux.lireFichier()
+        End Try
+    End Sub
+
+    Public Sub Vider()
+        Messages.Clear()
+        reponses.Clear()
+        If minuterie Is Nothing Then
+            minuterie = New Timer
+            minuterie.Interval = 50
+            minuterie.Start()
+        End If
+    End Sub
+
+    ''' <summary>Starts the main window as My.MyApplication does and lets it load.</summary>
+    Public Function Demarrer() As frmMain
+        Dim fenetre As frmMain = WinRAS.My.MyProject.Forms.frmMain
+        fenetre.Show()
+        Attendre()
+        Return fenetre
+    End Function
+
+    ''' <summary>Disposes the main window (without Q07) so that the next Demarrer starts anew.</summary>
+    Public Sub Fermer()
+        For Each f As Form In FormsOuvertes()
+            If f.Modal Then f.DialogResult = DialogResult.Cancel
+        Next
+        Attendre()
+        WinRAS.My.MyProject.Forms.frmMain = Nothing
+        For Each f As Form In FormsOuvertes()
+            f.Dispose()
+        Next
+        Attendre()
+    End Sub
+
+    ''' <summary>The next modal window is answered with this result.</summary>
+    Public Sub Repondre(ByVal resultat As DialogResult)
+        reponses.Enqueue(Sub(f) f.DialogResult = resultat)
+    End Sub
+
+    ''' <summary>The next modal window is handed to this action.</summary>
+    Public Sub Pendant(ByVal action As Action(Of Form))
+        reponses.Enqueue(action)
+    End Sub
+
+    Public Sub Attendre(Optional ByVal ms As Integer = 300)
+        Dim fin As Date = Now.AddMilliseconds(ms)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop While Now < fin
+    End Sub
+
+    Public Function FormsOuvertes() As Form()
+        Dim liste As New List(Of Form)
+        For Each f As Form In Application.OpenForms
+            liste.Add(f)
+        Next
+        Return liste.ToArray()
+    End Function
+
+    ''' <summary>True when a message box whose text holds this code was shown.</summary>
+    Public Function Montre(ByVal code As String) As Boolean
+        Return Messages.Exists(Function(m) m.Contains("(" & code & ")"))
+    End Function
+
+    Private Sub minuterie_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles minuterie.Tick
+        For Each f As Form In FormsOuvertes()
+            If f.Modal AndAlso f.Visible AndAlso Not traitees.Contains(f) Then
+                traitees.Add(f)
+                Dim texte As Control() = f.Controls.Find("lbl_texte", False)
+                If texte.Length > 0 Then Messages.Add(texte(0).Text)
+                If reponses.Count > 0 Then
+                    reponses.Dequeue()(f)
+                ElseIf texte.Length > 0 Then
+                    f.DialogResult = DialogResult.OK
+                End If
+                Exit For
+            End If
+        Next
+    End Sub
+End Module
