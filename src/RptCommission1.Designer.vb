@@ -1,7 +1,7 @@
 Imports WinRAS.predefinition
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class RptCommission1
-    Inherits System.Windows.Forms.Form
+    Inherits FormeImprimable
 
     'Form remplace la méthode Dispose pour nettoyer la liste des composants.
     <System.Diagnostics.DebuggerNonUserCode()> _

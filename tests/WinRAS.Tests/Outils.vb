@@ -15,10 +15,20 @@ Public Module Outils
         End Get
     End Property
 
+    ''' <summary>The repository's root, five folders above the test assembly.</summary>
+    Public ReadOnly Property Racine() As String
+        Get
+            Return IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Outils).Assembly.Location), "..", "..", "..", "..", ".."))
+        End Get
+    End Property
+
     ''' <summary>Closes every window and empties the profile, as on a first start.</summary>
     Public Sub Neuf()
         Installer()
         Fermer()
+        ' A new process starts with no FSS section read.
+        Taux.masseSalarialeFSS = 0D
+        Taux.reducVerteFSS_IW = False
         If IO.Directory.Exists(Dossier) Then IO.Directory.Delete(Dossier, True)
         Vider()
     End Sub
@@ -63,6 +73,19 @@ Public Module Outils
         Return fenetre
     End Function
 
+    ''' <summary>Starts, then closes the first-start windows as a user does: a payroll for the FSS, then Commencer.</summary>
+    Public Function DemarrerPret() As frmMain
+        Dim principal As frmMain = Demarrer()
+        Dim fss As frmFSS = CType(Enfant(principal, "frmFSS"), frmFSS)
+        If fss IsNot Nothing Then
+            fss.txt_MasseSalariale_MS.Text = "100 000,00"
+            Cliquer(fss.btn_enregistrer)
+        End If
+        Dim accueil As frmDefault = CType(Enfant(principal, "frmDefault"), frmDefault)
+        If accueil IsNot Nothing Then Cliquer(accueil.btn_commencer)
+        Return principal
+    End Function
+
     ''' <summary>Disposes the main window (without Q07) so that the next Demarrer starts anew.</summary>
     Public Sub Fermer()
         For Each f As Form In FormsOuvertes()
@@ -102,6 +125,25 @@ Public Module Outils
         Return liste.ToArray()
     End Function
 
+    ''' <summary>Raises Click as a mouse click on the control does (image buttons are PictureBoxes).</summary>
+    Public Sub Cliquer(ByVal controle As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(controle, New Object() {EventArgs.Empty})
+        Attendre(100)
+    End Sub
+
+    Public Sub CliquerLien(ByVal lien As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lien, New Object() {New LinkLabelLinkClickedEventArgs(lien.Links(0))})
+        Attendre(100)
+    End Sub
+
+    ''' <summary>The child window of the main window with this name.</summary>
+    Public Function Enfant(ByVal principal As frmMain, ByVal nom As String) As Form
+        For Each f As Form In principal.MdiChildren
+            If f.Name = nom Then Return f
+        Next
+        Return Nothing
+    End Function
+
     ''' <summary>True when a message box whose text holds this code was shown.</summary>
     Public Function Montre(ByVal code As String) As Boolean
         Return Messages.Exists(Function(m) m.Contains("(" & code & ")"))
@@ -111,7 +153,8 @@ Public Module Outils
         For Each f As Form In FormsOuvertes()
             If f.Modal AndAlso f.Visible AndAlso Not traitees.Contains(f) Then
                 traitees.Add(f)
-                Dim texte As Control() = f.Controls.Find("lbl_texte", False)
+                ' CMessageBox builds a plain Form around a label named lbl_texte.
+                Dim texte As Control() = If(f.GetType() Is GetType(Form), f.Controls.Find("lbl_texte", False), New Control() {})
                 If texte.Length > 0 Then Messages.Add(texte(0).Text)
                 If reponses.Count > 0 Then
                     reponses.Dequeue()(f)
