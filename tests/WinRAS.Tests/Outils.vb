@@ -131,6 +131,21 @@ Public Module Outils
         Attendre(100)
     End Sub
 
+    ''' <summary>Raises Validating then Validated, as leaving the control does.</summary>
+    Public Sub Valider(ByVal controle As Control)
+        Dim methode As Reflection.MethodInfo = GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim annuler As New ComponentModel.CancelEventArgs
+        methode.Invoke(controle, New Object() {annuler})
+        If Not annuler.Cancel Then GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(controle, New Object() {EventArgs.Empty})
+        Attendre(100)
+    End Sub
+
+    ''' <summary>Raises Leave, as moving to the next box does.</summary>
+    Public Sub Quitter(ByVal controle As Control)
+        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(controle, New Object() {EventArgs.Empty})
+        Attendre(100)
+    End Sub
+
     Public Sub CliquerLien(ByVal lien As LinkLabel)
         GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lien, New Object() {New LinkLabelLinkClickedEventArgs(lien.Links(0))})
         Attendre(100)
@@ -142,6 +157,42 @@ Public Module Outils
             If f.Name = nom Then Return f
         Next
         Return Nothing
+    End Function
+
+    ''' <summary>The PDFs of Debian's CUPS PDF printer, which writes to ~/PDF of the user's passwd entry.</summary>
+    Public Function PDFs() As String()
+        Dim dossierPDF As String = ""
+        For Each ligne As String In IO.File.ReadAllLines("/etc/passwd")
+            If ligne.StartsWith(Environment.UserName & ":") Then dossierPDF = IO.Path.Combine(ligne.Split(":"c)(5), "PDF")
+        Next
+        Return If(IO.Directory.Exists(dossierPDF), IO.Directory.GetFiles(dossierPDF, "*.pdf"), New String() {})
+    End Function
+
+    ''' <summary>Waits for the printer to write a PDF that was not there before.</summary>
+    Public Function NouveauPDF(ByVal avant As String()) As String
+        For essai As Integer = 1 To 120
+            For Each fichier As String In PDFs()
+                If Array.IndexOf(avant, fichier) < 0 AndAlso Pages(fichier) > 0 Then Return fichier
+            Next
+            Attendre(250)
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>The page count that poppler's pdfinfo reads, 0 while the file is incomplete.</summary>
+    Public Function Pages(ByVal pdf As String) As Integer
+        Dim info As New ProcessStartInfo("pdfinfo", """" & pdf & """")
+        info.UseShellExecute = False
+        info.RedirectStandardOutput = True
+        info.RedirectStandardError = True
+        Using p As Process = Process.Start(info)
+            Dim sortie As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            For Each ligne As String In sortie.Split(ControlChars.Lf)
+                If ligne.StartsWith("Pages:") Then Return CInt(ligne.Substring(6).Trim())
+            Next
+        End Using
+        Return 0
     End Function
 
     ''' <summary>True when a message box whose text holds this code was shown.</summary>
