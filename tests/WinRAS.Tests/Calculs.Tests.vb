@@ -28,7 +28,7 @@ Public Class CalculsTests
         Assert.Equal(5.48D, Calculs.Calculer_AP(emplo))
         Assert.Equal(7.67D, Calculs.Calculer_AP1(emplo))
         Calculs.setCurrentLangue(New Globalization.CultureInfo("fr-CA"))
-        Assert.Equal("A :      11 635 et moins", Calculs.Calculer_CodeRetenues_O(emplo).Replace(ChrW(160), " ").Replace(ChrW(8239), " "))
+        Assert.Equal("A :      11 635 et moins", Outils.Texte(Calculs.Calculer_CodeRetenues_O(emplo)))
     End Sub
 
     <Fact>

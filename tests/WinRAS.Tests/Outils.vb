@@ -146,6 +146,36 @@ Public Module Outils
         Attendre(100)
     End Sub
 
+    ''' <summary>The text with the narrow and no-break spaces of the fr-CA format made plain.</summary>
+    Public Function Texte(ByVal valeur As String) As String
+        Return valeur.Replace(ChrW(160), " ").Replace(ChrW(8239), " ")
+    End Function
+
+    ''' <summary>Raises KeyDown on the control, as pressing the key does.</summary>
+    Public Sub Touche(ByVal controle As Control, ByVal touche As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(controle, New Object() {New KeyEventArgs(touche)})
+        Attendre(100)
+    End Sub
+
+    ''' <summary>Types a path in Mono's file dialog and opens it.</summary>
+    Public Sub ChoisirFichier(ByVal dialogue As Form, ByVal chemin As String)
+        For Each c As Control In Descendants(dialogue)
+            If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = chemin
+        Next
+        For Each c As Control In Descendants(dialogue)
+            If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = "Open" Then CType(c, Button).PerformClick()
+        Next
+    End Sub
+
+    Private Function Descendants(ByVal parent As Control) As List(Of Control)
+        Dim liste As New List(Of Control)
+        For Each c As Control In parent.Controls
+            liste.Add(c)
+            liste.AddRange(Descendants(c))
+        Next
+        Return liste
+    End Function
+
     Public Sub CliquerLien(ByVal lien As LinkLabel)
         GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lien, New Object() {New LinkLabelLinkClickedEventArgs(lien.Links(0))})
         Attendre(100)

@@ -72,7 +72,7 @@ Public Class PrincipalTests
                            f.Close()
                        End Sub)
         principal.CotisationAuFondsDesServicesDeSanteFSSToolStripMenuItem.PerformClick()
-        Assert.Equal("2 345 678,90", relu.Replace(ChrW(160), " ").Replace(ChrW(8239), " "))
+        Assert.Equal("2 345 678,90", Outils.Texte(relu))
     End Sub
 
     <Fact>
