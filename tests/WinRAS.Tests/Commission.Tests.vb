@@ -3,18 +3,7 @@
 ''' cumulative amounts, save, print and language.
 ''' </summary>
 Public Class CommissionTests
-    Implements IDisposable
-
-    Private principal As frmMain
-
-    Public Sub New()
-        Outils.Neuf()
-        principal = Outils.DemarrerPret()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Outils.Fermer()
-    End Sub
+    Inherits AvecPrincipal
 
     ''' <summary>File > New > commission employee: 52 pays, the first one, 1000,00 of commissions.</summary>
     Private Function NouvelleFiche(ByVal nom As String) As frmCommission

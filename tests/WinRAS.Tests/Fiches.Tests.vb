@@ -3,18 +3,7 @@
 ''' cut / copy / paste and the status bar.
 ''' </summary>
 Public Class FichesTests
-    Implements IDisposable
-
-    Private principal As frmMain
-
-    Public Sub New()
-        Outils.Neuf()
-        principal = Outils.DemarrerPret()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Outils.Fermer()
-    End Sub
+    Inherits AvecPrincipal
 
     Private Sub Enregistrer(ByVal emplo As employe)
         If emplo.Categorie Then CType(emplo, regulier).ajouterRegulier() Else CType(emplo, commission).ajouterCommission()

@@ -247,3 +247,19 @@ Public Module Outils
         Next
     End Sub
 End Module
+
+''' <summary>A fresh profile and the main window started past its first-start windows, closed after each test.</summary>
+Public MustInherit Class AvecPrincipal
+    Implements IDisposable
+
+    Protected principal As frmMain
+
+    Protected Sub New()
+        Outils.Neuf()
+        principal = Outils.DemarrerPret()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Outils.Fermer()
+    End Sub
+End Class

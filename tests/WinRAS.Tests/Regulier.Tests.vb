@@ -3,18 +3,7 @@
 ''' information and language.
 ''' </summary>
 Public Class RegulierTests
-    Implements IDisposable
-
-    Private principal As frmMain
-
-    Public Sub New()
-        Outils.Neuf()
-        principal = Outils.DemarrerPret()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Outils.Fermer()
-    End Sub
+    Inherits AvecPrincipal
 
     ''' <summary>File > New > salaried employee, filled as a user does: 52 pays, the first one, 1000,00.</summary>
     Private Function NouvelleFiche(ByVal nom As String) As frmRegulier
