@@ -98,20 +98,14 @@ Public Class CommissionTests
     <Fact>
     Public Sub ImpressionDeLaFiche()
         NouvelleFiche("Simard")
-        Dim avant As String() = Outils.PDFs()
-        Outils.Pendant(Sub(f) f.DialogResult = DialogResult.OK)
-        principal.PrintToolStripButton.PerformClick()
-        Assert.Equal(2, Outils.Pages(Outils.NouveauPDF(avant)))
+        Assert.Equal(2, Outils.PagesImprimees(AddressOf principal.PrintToolStripButton.PerformClick))
     End Sub
 
     <Fact>
     Public Sub ImpressionDesResultats()
         Outils.Cliquer(NouvelleFiche("Paquette").btn_result)
-        Dim avant As String() = Outils.PDFs()
-        Outils.Pendant(Sub(f) f.DialogResult = DialogResult.OK)
         ' File > Print with the results window active prints the results.
-        principal.PrintToolStripMenuItem.PerformClick()
-        Assert.Equal(1, Outils.Pages(Outils.NouveauPDF(avant)))
+        Assert.Equal(1, Outils.PagesImprimees(AddressOf principal.PrintToolStripMenuItem.PerformClick))
     End Sub
 
     <Fact>

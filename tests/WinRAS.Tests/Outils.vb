@@ -190,7 +190,7 @@ Public Module Outils
     End Function
 
     ''' <summary>The PDFs of Debian's CUPS PDF printer, which writes to ~/PDF of the user's passwd entry.</summary>
-    Public Function PDFs() As String()
+    Private Function PDFs() As String()
         Dim dossierPDF As String = ""
         For Each ligne As String In IO.File.ReadAllLines("/etc/passwd")
             If ligne.StartsWith(Environment.UserName & ":") Then dossierPDF = IO.Path.Combine(ligne.Split(":"c)(5), "PDF")
@@ -198,8 +198,16 @@ Public Module Outils
         Return If(IO.Directory.Exists(dossierPDF), IO.Directory.GetFiles(dossierPDF, "*.pdf"), New String() {})
     End Function
 
+    ''' <summary>Runs a print job, answering the print dialog with OK, and counts the pages of the PDF it writes.</summary>
+    Public Function PagesImprimees(ByVal imprimer As Action) As Integer
+        Dim avant As String() = PDFs()
+        Pendant(Sub(f) f.DialogResult = DialogResult.OK)
+        imprimer()
+        Return Pages(NouveauPDF(avant))
+    End Function
+
     ''' <summary>Waits for the printer to write a PDF that was not there before.</summary>
-    Public Function NouveauPDF(ByVal avant As String()) As String
+    Private Function NouveauPDF(ByVal avant As String()) As String
         For essai As Integer = 1 To 120
             For Each fichier As String In PDFs()
                 If Array.IndexOf(avant, fichier) < 0 AndAlso Pages(fichier) > 0 Then Return fichier
@@ -210,7 +218,7 @@ Public Module Outils
     End Function
 
     ''' <summary>The page count that poppler's pdfinfo reads, 0 while the file is incomplete.</summary>
-    Public Function Pages(ByVal pdf As String) As Integer
+    Private Function Pages(ByVal pdf As String) As Integer
         Dim info As New ProcessStartInfo("pdfinfo", """" & pdf & """")
         info.UseShellExecute = False
         info.RedirectStandardOutput = True

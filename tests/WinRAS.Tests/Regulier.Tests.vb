@@ -108,20 +108,14 @@ Public Class RegulierTests
     <Fact>
     Public Sub ImpressionDeLaFiche()
         NouvelleFiche("Pelletier")
-        Dim avant As String() = Outils.PDFs()
-        Outils.Pendant(Sub(f) f.DialogResult = DialogResult.OK)
-        principal.PrintToolStripMenuItem.PerformClick()
-        Assert.Equal(2, Outils.Pages(Outils.NouveauPDF(avant)))
+        Assert.Equal(2, Outils.PagesImprimees(AddressOf principal.PrintToolStripMenuItem.PerformClick))
     End Sub
 
     <Fact>
     Public Sub ImpressionDesResultats()
         Outils.Cliquer(NouvelleFiche("Lapointe").btn_result)
         Dim resultat As RptResultRegulier = CType(Outils.Enfant(principal, "RptResultRegulier"), RptResultRegulier)
-        Dim avant As String() = Outils.PDFs()
-        Outils.Pendant(Sub(f) f.DialogResult = DialogResult.OK)
-        Outils.Cliquer(resultat.btn_imprimer)
-        Assert.Equal(1, Outils.Pages(Outils.NouveauPDF(avant)))
+        Assert.Equal(1, Outils.PagesImprimees(Sub() Outils.Cliquer(resultat.btn_imprimer)))
         Assert.True(resultat.btn_imprimer.Visible)
     End Sub
 
