@@ -87,7 +87,7 @@ Partial Class frmMain
         Me.tim_temps = New System.Windows.Forms.Timer(Me.components)
         Me.ToolStripButton1 = New System.Windows.Forms.ToolStripButton()
         Me.PrintDialog = New System.Windows.Forms.PrintDialog()
-        Me.hlpPrvHelpChmFile = New System.Windows.Forms.HelpProvider()
+        Me.hlpPrvHelpChmFile = New FournisseurAide()
         Me.MenuStrip.SuspendLayout()
         Me.ToolStrip.SuspendLayout()
         Me.StatusStrip.SuspendLayout()

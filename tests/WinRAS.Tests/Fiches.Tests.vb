@@ -171,6 +171,10 @@ Public Class FichesTests
         Outils.Attendre()
         Outils.Touche(principal, Keys.F1)
         Assert.Equal("SalaireOnglet2.htm", principal.hlpPrvHelpChmFile.GetHelpKeyword(principal))
+        ' The tab's help link sends F1 to the sheet, which asks for its tab's topic.
+        Outils.Cliquer(fiche.lbl_aideDeduc)
+        Outils.Attendre(1500)
+        Assert.Contains("Aide_WinRAS_vf.chm::/SalaireOnglet2.htm", IO.File.ReadAllText(journal))
 
         principal.AideSurWinRASToolStripMenuItem.PerformClick()
         Outils.Attendre(1500)
