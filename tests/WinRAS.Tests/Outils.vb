@@ -176,11 +176,6 @@ Public Module Outils
         Return liste
     End Function
 
-    Public Sub CliquerLien(ByVal lien As LinkLabel)
-        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lien, New Object() {New LinkLabelLinkClickedEventArgs(lien.Links(0))})
-        Attendre(100)
-    End Sub
-
     ''' <summary>The child window of the main window with this name.</summary>
     Public Function Enfant(ByVal principal As frmMain, ByVal nom As String) As Form
         For Each f As Form In principal.MdiChildren
