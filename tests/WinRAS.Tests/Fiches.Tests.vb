@@ -175,6 +175,13 @@ Public Class FichesTests
         Outils.Cliquer(fiche.lbl_aideDeduc)
         Outils.Attendre(1500)
         Assert.Contains("Aide_WinRAS_vf.chm::/SalaireOnglet2.htm", IO.File.ReadAllText(journal))
+        ' The toolbar help button on a commission results window asks for the results' topic.
+        principal.ouvrirEmplo(Vendeur("Roy"))
+        Outils.Attendre()
+        Outils.Cliquer(CType(principal.ActiveMdiChild, frmCommission).btn_result)
+        principal.HelpToolStripButton.PerformClick()
+        Outils.Attendre(1500)
+        Assert.Contains("Aide_WinRAS_vf.chm::/RetenuesCom.htm", IO.File.ReadAllText(journal))
 
         principal.AideSurWinRASToolStripMenuItem.PerformClick()
         Outils.Attendre(1500)
