@@ -122,7 +122,7 @@ Public Class Calculs
 
     Public Shared Function Calcul_Cotis_RRQ_C_C1(ByRef Employe As employe) As Decimal
 
-        Calcul_Cotis_RRQ_C_C1 = Taux.tauxCotisRRQ * Calculer_S3(Employe) - Taux.ExempAnnuelRRQ / Calculer_Periode(Employe.PeriodePaie_P)
+        Calcul_Cotis_RRQ_C_C1 = Taux.tauxCotisRRQ * (Calculer_S3(Employe) - Taux.ExempAnnuelRRQ / Calculer_Periode(Employe.PeriodePaie_P))
 
         If Calcul_Cotis_RRQ_C_C1 + Employe.CotisationRRQ_A5 > Taux.cotisMaxRRQ Then Calcul_Cotis_RRQ_C_C1 = Taux.cotisMaxRRQ - Employe.CotisationRRQ_A5
 

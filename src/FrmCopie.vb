@@ -169,7 +169,13 @@ Public Class frmCopie
         'true donc le code respecte les règles
 
         Dim invalid As Boolean = False
-        If Not Valider_NAS() Then
+        Dim nasValide As Boolean = False
+        ' A non-digit character makes Valider_NAS throw; the number is then refused.
+        Try
+            nasValide = Valider_NAS()
+        Catch
+        End Try
+        If Not nasValide Then
             invalid = True
             GestionMessage.AfficherMessage(Me, "E03", "**Opt1**", "**Opt2**")
             txt_NAS.Select()
@@ -202,9 +208,9 @@ Public Class frmCopie
         Dim nouvelEmplo As employe
         ' ValiderEmplo reads the nom field, so it must be assigned before validation runs.
         nom = txt_Nom.Text
-        ' An empty number is stored as 0.
-        nas = Decimal.Parse(If(txt_NAS.Text.Trim <> "", txt_NAS.Text.Trim, "0"), entierFormat)
         If ValiderEmplo() Then
+            ' An empty number is stored as 0; ValiderEmplo has checked the digits.
+            nas = Decimal.Parse(If(txt_NAS.Text.Trim <> "", txt_NAS.Text.Trim, "0"), entierFormat)
             ' Categorie decides which subclass is built. The CType casts assume that emplo is
             ' already that same subclass. The argument order must match the constructor signature
             ' exactly.

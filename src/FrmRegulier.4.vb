@@ -37,10 +37,11 @@ Partial Public Class frmRegulier
             ModifRafraichir = True
             txt_DeductionLigne19_J3.Text = ""
             ModifRafraichir = False
-        Else
-            ' Runs when J is emptied or while rafraichir is set. Str puts a leading space before a
-            ' non-negative number, so PRJ is never empty after this. Setting PRJ fires
-            ' case_J_a_zero, which then clears J, already empty here.
+        ElseIf Not ModifRafraichir Or txt_NombrePeriode_PRJ.TextLength = 0 Then
+            ' Runs when J is emptied or while rafraichir is set, but keeps a PRJ typed by the user
+            ' while J is cleared. Str puts a leading space before a non-negative number, so PRJ is
+            ' never empty after this. Setting PRJ fires case_J_a_zero, which then clears J, already
+            ' empty here.
             txt_NombrePeriode_PRJ.Text = Str(Calculs.Calculer_Periode(cob_PeriodePaie_P.SelectedIndex, CInt(cob_PeriodeCourante_PC.SelectedValue)))
         End If
     End Sub
@@ -365,6 +366,9 @@ Partial Public Class frmRegulier
             cbx_Indicateur_Gestion.Checked = False
         End If
 
+        ' These are the tab's checks, not field checks: they leave no one-shot flag behind, so a
+        ' corrected field passes at the next tab change.
+        boNePasValider = False
         'Active le champ "Indicateur de gestion" s'il y a une valeur dans un des champs gratification
         validerGratification = Not boValeurNonValide
     End Function

@@ -38,6 +38,7 @@ Public Class RptCommission1
         ' The image is drawn at the page graphics origin with no scaling, so the form's pixel size
         ' sets its printed size.
         e.Graphics.DrawImage(customImage, 0, 0) 'impression
+        customImage.Dispose()
         ' The same event args object is returned, so the caller keeps control of HasMorePages.
         Return e
     End Function

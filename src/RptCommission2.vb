@@ -24,6 +24,7 @@ Public Class RptCommission2
         Dim imageForm As New System.Drawing.Bitmap(Me.Width, Me.Height)
         Me.DrawToBitmap(imageForm, New Rectangle(0, 0, imageForm.Width, imageForm.Height))
         e.Graphics.DrawImage(imageForm, 0, 0)
+        imageForm.Dispose()
         Return e
     End Function
 

@@ -43,6 +43,7 @@ Public Class RptRegulier1
         Dim bitmap As New Bitmap(Me.Width, Me.Height)
         Me.DrawToBitmap(bitmap, New Rectangle(0, 0, bitmap.Width, bitmap.Height))
         e.Graphics.DrawImage(bitmap, 0, 0)
+        bitmap.Dispose()
         Return e
     End Function
 

@@ -42,6 +42,7 @@ Public Class RptRegulier2
         Dim bm As New Bitmap(Me.Width, Me.Height)
         Me.DrawToBitmap(bm, New Rectangle(0, 0, bm.Width, bm.Height))
         e.Graphics.DrawImage(bm, 0, 0)
+        bm.Dispose()
         Return e
     End Function
 

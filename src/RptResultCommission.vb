@@ -66,6 +66,7 @@ Public Class RptResultCommission
         Dim bit As New Bitmap(Me.Width, Me.Height)
         Me.DrawToBitmap(bit, New Rectangle(0, 0, bit.Width, bit.Height))
         e.Graphics.DrawImage(bit, 0, 0)
+        bit.Dispose()
     End Sub
 
     Private Sub ajusterInterface()
@@ -183,20 +184,23 @@ Public Class RptResultCommission
     Public Sub imprimer()
 
         ' PrintPage captures the form itself, so the border, both buttons and the scroll bars are
-        ' hidden first and restored after PD.Print returns. Print raises PrintPage on this thread,
-        ' so the capture sees the hidden state.
+        ' hidden first and restored after PD.Print returns or fails. Print raises PrintPage on this
+        ' thread, so the capture sees the hidden state.
         FormBorderStyle = Windows.Forms.FormBorderStyle.None
         btn_fermer.Visible = False
         btn_imprimer.Visible = False
         VerticalScroll.Visible = False
         HorizontalScroll.Visible = False
         PD.PrinterSettings = frmMain.Printer
-        PD.Print()
-        FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
-        btn_fermer.Visible = True
-        btn_imprimer.Visible = True
-        VerticalScroll.Visible = True
-        HorizontalScroll.Visible = True
+        Try
+            PD.Print()
+        Finally
+            FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
+            btn_fermer.Visible = True
+            btn_imprimer.Visible = True
+            VerticalScroll.Visible = True
+            HorizontalScroll.Visible = True
+        End Try
 
     End Sub
 

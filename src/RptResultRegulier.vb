@@ -74,6 +74,7 @@ Public Class RptResultRegulier
         Me.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
 
         e.Graphics.DrawImage(bmp, 0, 0)
+        bmp.Dispose()
     End Sub
 
 
@@ -225,7 +226,7 @@ Public Class RptResultRegulier
 
     ''' <summary>
     ''' The border, scroll bars and both buttons are hidden before PD.Print so the bitmap taken in
-    ''' PD_PrintPage leaves them out. They are restored only after Print returns.
+    ''' PD_PrintPage leaves them out. They are restored after Print returns or fails.
     ''' </summary>
     Public Sub imprimer()
 
@@ -236,13 +237,15 @@ Public Class RptResultRegulier
         btn_imprimer.Visible = False
 
         PD.PrinterSettings = frmMain.Printer
-        PD.Print()
-
-        Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
-        btn_fermer.Visible = True
-        btn_imprimer.Visible = True
-        Me.VerticalScroll.Visible = True                    '¦ Remettre la Scroll bar
-        Me.HorizontalScroll.Visible = True
+        Try
+            PD.Print()
+        Finally
+            Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
+            btn_fermer.Visible = True
+            btn_imprimer.Visible = True
+            Me.VerticalScroll.Visible = True                    '¦ Remettre la Scroll bar
+            Me.HorizontalScroll.Visible = True
+        End Try
 
     End Sub
 

@@ -229,6 +229,7 @@ Partial Public Class frmCommission
         ' These brushes are created on every repaint, so they are freed here.
         fillBrush.Dispose()
         textBrush.Dispose()
+        sf.Dispose()
     End Sub
 
 

@@ -65,10 +65,19 @@ Public Class frmFSS
         Else
             ' "N" in fr-CA gives two decimals and grouped thousands, so 1234567,5 becomes "1 234
             ' 567,50".
-            CType(sender, TextBox).Text = Decimal.Parse(CType(sender, TextBox).Text.Trim, montantFormat).ToString _
-                                        ("N", montantFormat)
+            CType(sender, TextBox).Text = masseSalarialeSaisie().ToString("N", montantFormat)
         End If
     End Sub
+
+    ''' <summary>
+    ''' The amount in the box, read in fr-CA. An empty box, or text that is no amount (a space after
+    ''' the decimal comma, pasted letters), counts as 0.
+    ''' </summary>
+    Private Function masseSalarialeSaisie() As Decimal
+        Dim montant As Decimal = 0
+        Decimal.TryParse(txt_MasseSalariale_MS.Text, NumberStyles.Number, montantFormat, montant)
+        Return montant
+    End Function
 
     Private Sub enregistrerFichierFSS()
         Dim fichierFSS As New XmlDocument
@@ -153,7 +162,7 @@ Public Class frmFSS
 
     Private Sub btn_fermer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles btn_fermer.Click
-        Dim masseSalariale As Decimal = If(txt_MasseSalariale_MS.Text = "", 0, Decimal.Parse(txt_MasseSalariale_MS.Text, montantFormat))
+        Dim masseSalariale As Decimal = masseSalarialeSaisie()
 
         ' Only the amount is compared here; checkbox changes set isModif in CheckedChanged.
         If masseSalariale <> Taux.masseSalarialeFSS Then isModif = True
@@ -167,6 +176,8 @@ Public Class frmFSS
         ' Validation runs on every close, including the title bar button. An empty or zero amount,
         ' or the reduction at or above the threshold, keeps the form open.
         If validerFenFSS() Then e.Cancel = True
+        ' The amount is compared on every close too, so the title bar button also asks Q01.
+        If masseSalarialeSaisie() <> Taux.masseSalarialeFSS Then isModif = True
 
         If (isModif And Not e.Cancel) Then
             If GestionMessage.AfficherMessage(Me, "Q01", "**Opt1**", "**Opt2**") = Windows.Forms.DialogResult.Yes Then
@@ -189,14 +200,14 @@ Public Class frmFSS
 
     Private Function validerFenFSS() As Boolean
         Dim AuMoinsUneErreur As Boolean = False
-        Dim masseSalariale As Decimal = If(txt_MasseSalariale_MS.Text = "", 0, Decimal.Parse(txt_MasseSalariale_MS.Text, montantFormat))
+        Dim masseSalariale As Decimal = masseSalarialeSaisie()
 
         If masseSalariale = 0 Then
             GestionMessage.AfficherMessage(Me, "E73", "**Opt1**", "**Opt2**")
             AuMoinsUneErreur = True
         End If
 
-        Dim masseSalarialeTemp = If(txt_MasseSalariale_MS.Text = "", 0, Decimal.Parse(txt_MasseSalariale_MS.Text, montantFormat))
+        Dim masseSalarialeTemp = masseSalarialeSaisie()
         ' The reduction is allowed only below borne2FSS. Unticking it here fires CheckedChanged,
         ' which marks the form modified.
         If (masseSalarialeTemp >= Taux.borne2FSS And cb_reducVerteFSS_IW.Checked) Then
@@ -315,7 +326,7 @@ Public Class frmFSS
     End Sub
 
     Private Sub cb_reductVerte_IW_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb_reducVerteFSS_IW.CheckedChanged
-        Dim masseSalarialeTemp As Decimal = If(txt_MasseSalariale_MS.Text = "", 0, Decimal.Parse(txt_MasseSalariale_MS.Text, montantFormat))
+        Dim masseSalarialeTemp As Decimal = masseSalarialeSaisie()
         If Not inLoadingForm Then
             isModif = True
             If (masseSalarialeTemp >= Taux.borne2FSS And cb_reducVerteFSS_IW.Checked) Then

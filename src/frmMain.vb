@@ -19,7 +19,7 @@ Public Class frmMain
 #End Region
     Friend Printer As System.Drawing.Printing.PrinterSettings
 
-    Private Declare Ansi Function CreateMutex Lib "kernel32" Alias "CreateMutexA" (ByVal lpMutexAttributes As Long, ByVal bInitialOwner As Long, ByVal lpName As String) As Long
+    Private Declare Ansi Function CreateMutex Lib "kernel32" Alias "CreateMutexA" (ByVal lpMutexAttributes As IntPtr, ByVal bInitialOwner As Integer, ByVal lpName As String) As IntPtr
 
 #Region "Constructeur"
     Public Sub New()
@@ -167,8 +167,8 @@ Public Class frmMain
 #Region "Action Menu"
 
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim ptrSec As Long
-        Dim ptrNext As Long
+        Dim ptrSec As IntPtr
+        Dim ptrNext As Integer
 
         ' A named mutex is created for this year and version. Its handle is not kept and nothing
         ' here reads the result.
@@ -360,7 +360,7 @@ Public Class frmMain
         If Not Me.ActiveMdiChild Is Nothing Then
             ' NumberStyles.Any allows signs, group separators and a currency symbol. The
             ' separators are those of fr-CA.
-            If TypeOf Me.ActiveMdiChild.ActiveControl Is TextBox And Decimal.TryParse(Me.ActiveMdiChild.ActiveControl.Text, Globalization.NumberStyles.Any, System.Globalization.CultureInfo.GetCultureInfo("fr-CA"), Nothing) Then
+            If TypeOf Me.ActiveMdiChild.ActiveControl Is TextBox AndAlso Decimal.TryParse(Me.ActiveMdiChild.ActiveControl.Text, Globalization.NumberStyles.Any, System.Globalization.CultureInfo.GetCultureInfo("fr-CA"), Nothing) Then
                 My.Computer.Clipboard.SetText(Me.ActiveMdiChild.ActiveControl.Text)
 
             End If
@@ -405,6 +405,7 @@ Public Class frmMain
         'Création de la form 2
         Dim aboutBox As New frmAPropos
         aboutBox.ShowDialog(Me) 'Affiche de la form 2
+        aboutBox.Dispose()
     End Sub
     Private Sub NewSalareToolStripButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NewSalareToolStripButton.Click, EmployeASalaireToolStripMenuItem.Click
         Dim AregulierChildForm As New frmRegulier
@@ -709,6 +710,7 @@ Public Class frmMain
         ' This dialog is modal and has no FenFSSFermer handler attached, so numResultOuvert is
         ' left untouched.
         fenMuletFSS.ShowDialog(Me)
+        fenMuletFSS.Dispose()
 
 
     End Sub
@@ -716,6 +718,7 @@ Public Class frmMain
         Dim fenMuletDefault As New frmDefault
 
         fenMuletDefault.ShowDialog()
+        fenMuletDefault.Dispose()
 
     End Sub
     Private Sub FermerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FermerToolStripMenuItem.Click
@@ -760,6 +763,8 @@ Public Class frmMain
 
             End If
         Catch objExcept As Exception
+            ' A job that failed midway must not leave the page counter for the next one.
+            Me.numPages = 0
             GestionMessage.AfficherMessage(Me, "E99", "**Opt1**", "**Opt2**")
         End Try
     End Sub
@@ -1018,6 +1023,7 @@ Public Class frmMain
         Dim desinstallform As New frmDesinstaller
 
         desinstallform.ShowDialog()
+        desinstallform.Dispose()
 
 
     End Sub

@@ -157,6 +157,7 @@ Partial Public Class frmRegulier
 
         bshBackColor.Dispose()
         bshTextColor.Dispose()
+        sfSettings.Dispose()
     End Sub
 
     ''' <summary>
@@ -279,6 +280,7 @@ Partial Public Class frmRegulier
     Private Sub afficherDeduc(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbl_gratifDeduc1.Click, lbl_gratifDeduc2.Click
         Dim frmInfoGrat As New frmInfoGrat()
         frmInfoGrat.ShowDialog(Me)
+        frmInfoGrat.Dispose()
     End Sub
 #End Region
 
@@ -423,6 +425,9 @@ Partial Public Class frmRegulier
                         RaiseEvent DoubleForm(employe.Nom)
                         If Not employe.ajouterRegulier Then
                             GestionMessage.AfficherMessage(Me, "E99", "**Opt1**", "**Opt2**")
+                            ' Not added: the sheet stays new and unsaved, so a later save adds it.
+                            RaiseEvent ChangementDeFocus(True)
+                            Exit Sub
                         End If
 
                         outilXML.ajouterDernierEmploFermer(Me.employe)
@@ -440,6 +445,8 @@ Partial Public Class frmRegulier
 
                     If Not employe.ajouterRegulier Then
                         GestionMessage.AfficherMessage(Me, "E99", "**Opt1**", "**Opt2**")
+                        RaiseEvent ChangementDeFocus(True)
+                        Exit Sub
                     End If
 
                     outilXML.ajouterDernierEmploFermer(Me.employe)
@@ -481,8 +488,8 @@ Partial Public Class frmRegulier
         Dim vPropertyValue As Decimal = Decimal.Parse(employe.GetType().GetProperty(CType(sender, TextBox).Name.Substring(4,
                 CType(sender, TextBox).Name.Length - 4)).GetValue(employe, Nothing).ToString())
         Dim vTextValue As Decimal
-        ' Parse would fail on an empty box or a lone ",", so both count as zero.
-        If CType(sender, TextBox).Text = "" Or CType(sender, TextBox).Text = "," Then
+        ' Parse would fail on a blank box or a lone ",", so both count as zero.
+        If CType(sender, TextBox).Text.Trim() = "" Or CType(sender, TextBox).Text.Trim() = "," Then
             vTextValue = 0
         Else
             vTextValue = Decimal.Parse(CType(sender, TextBox).Text.Trim(), montantFormat)
@@ -771,6 +778,8 @@ Partial Public Class frmRegulier
         If position <> 0 And Asc(e.KeyChar) = 44 Or Asc(e.KeyChar) = 46 Then
             carInvalide = True
         End If
+        ' A space is a thousands separator only: after the decimal separator it is refused.
+        If carExiste And Asc(e.KeyChar) = 32 Then carInvalide = True
 
         ' At most nine characters are allowed before a separator. With "123456789" a tenth digit
         ' is refused but "," is still accepted, and once a separator is present the limit no

@@ -14,8 +14,9 @@ Public Class myTextbox
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
         MyBase.OnPaint(e)
         Dim p As Pen = New Pen(GetBorderColor, 1.0F)
-        ' DrawRectangle covers Width+1 by Height+1 pixels, so subtracting one keeps the border
-        ' inside the area.
-        e.Graphics.DrawRectangle(p, New Rectangle(e.ClipRectangle.X, e.ClipRectangle.Y, e.ClipRectangle.Width - 1, e.ClipRectangle.Height - 1))
+        ' The border follows the control's edge, whatever part is repainted. DrawRectangle covers
+        ' Width+1 by Height+1 pixels, so subtracting one keeps the border inside the area.
+        e.Graphics.DrawRectangle(p, New Rectangle(0, 0, ClientSize.Width - 1, ClientSize.Height - 1))
+        p.Dispose()
     End Sub
 End Class

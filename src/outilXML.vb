@@ -496,7 +496,7 @@ Public Class outilXML
             ' that name.
             If boExist And boVraiFaux = False Then
                 Dim xnValue As XmlElement = xmlEmploye.CreateElement(strElem)
-                xnValue.InnerText = strValue
+                xnValue.InnerText = strValue.Replace(".", ",")
                 xnPerso.AppendChild(xnValue)
                 boVraiFaux = True
             End If
@@ -605,7 +605,7 @@ Public Class outilXML
             xnEmployer.AppendChild(xnValue)
 
             xnValue = xmlEmploye.CreateElement("MontantLigne7_E")
-            xnValue.InnerText = CStr(varE)
+            xnValue.InnerText = CStr(varE).Replace(".", ",")
             xnEmployer.AppendChild(xnValue)
 
             xnValue = xmlEmploye.CreateElement("DeductionLigne16_J")

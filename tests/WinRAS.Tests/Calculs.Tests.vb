@@ -25,6 +25,7 @@ Public Class CalculsTests
         Assert.Equal(118.015D, Calculs.Calculer_A(emplo))
         ' QPP: 5,4 % x (1000 - 3500 / 52) = 50,37; QPIP: 0,548 % and 0,767 % of 1000.
         Assert.Equal(50.37D, Math.Round(Calculs.Calculer_C(emplo), 2))
+        Assert.Equal(50.37D, Math.Round(Calculs.Calcul_Cotis_RRQ_C_C1(emplo), 2))
         Assert.Equal(5.48D, Calculs.Calculer_AP(emplo))
         Assert.Equal(7.67D, Calculs.Calculer_AP1(emplo))
         Calculs.setCurrentLangue(New Globalization.CultureInfo("fr-CA"))

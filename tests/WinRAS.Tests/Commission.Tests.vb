@@ -31,6 +31,10 @@ Public Class CommissionTests
         fiche.txt_CommissionPeriode_CO.Text = "1234,5"
         Outils.Quitter(fiche.txt_CommissionPeriode_CO)
         Assert.Equal("1 234,50", Outils.Texte(fiche.txt_CommissionPeriode_CO.Text))
+        fiche.txt_CotisationRPA_F1.Text = " "
+        Assert.Equal(0D, fiche.emploForm.CotisationRPA_F1)
+        fiche.txt_CotisationRPA_F1.Text = "12,"
+        Assert.True(Outils.Refuse(fiche.txt_CotisationRPA_F1, " "c))
 
         fiche.cob_PeriodeCourante_PC.SelectedIndex = 0
         fiche.txt_CommissionPeriode_CO.Text = ""

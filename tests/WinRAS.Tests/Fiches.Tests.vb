@@ -100,6 +100,11 @@ Public Class FichesTests
         Next
         Assert.False(principal.Enabled)
         copie.txt_Nom.Text = "Gagné, copie"
+        ' A number with a digit left out is refused with E03.
+        copie.txt_NAS.Text = "1 3 456 789"
+        Outils.Cliquer(copie.btn_enregistrer)
+        Assert.True(Outils.Montre("E03"))
+        Assert.False(principal.Enabled)
         copie.txt_NAS.Text = "046 454 286"
         Outils.Cliquer(copie.btn_enregistrer)
         Assert.True(principal.Enabled)

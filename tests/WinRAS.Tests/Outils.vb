@@ -157,6 +157,13 @@ Public Module Outils
         Attendre(100)
     End Sub
 
+    ''' <summary>Raises KeyPress on the control, as typing the character does; True when the control refuses it.</summary>
+    Public Function Refuse(ByVal controle As Control, ByVal caractere As Char) As Boolean
+        Dim touche As New KeyPressEventArgs(caractere)
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(controle, New Object() {touche})
+        Return touche.Handled
+    End Function
+
     ''' <summary>Types a path in Mono's file dialog and opens it.</summary>
     Public Sub ChoisirFichier(ByVal dialogue As Form, ByVal chemin As String)
         For Each c As Control In Descendants(dialogue)

@@ -50,6 +50,12 @@ Public Class PrincipalTests
 
         Outils.Cliquer(fss.btn_enregistrer)
         Assert.True(Outils.Montre("E73"))
+        ' A space after the decimal comma is no amount: it reads as 0, saved or left.
+        Outils.Vider()
+        fss.txt_MasseSalariale_MS.Text = "12, 5"
+        Outils.Cliquer(fss.btn_enregistrer)
+        Assert.True(Outils.Montre("E73"))
+        Outils.Quitter(fss.txt_MasseSalariale_MS)
 
         fss.txt_MasseSalariale_MS.Text = "6 000 000,00"
         fss.cb_reducVerteFSS_IW.Checked = True
@@ -65,14 +71,19 @@ Public Class PrincipalTests
         Assert.True(Taux.reducVerteFSS_IW)
         Assert.True(principal.CotisationAuFondsDesServicesDeSanteFSSToolStripMenuItem.Enabled)
 
-        ' File > FSS shows the saved payroll again.
+        ' File > FSS shows the saved payroll again; a changed one closed by the title bar asks Q01.
         Dim relu As String = ""
         Outils.Pendant(Sub(f)
                            relu = CType(f, frmFSS).txt_MasseSalariale_MS.Text
-                           f.Close()
+                           CType(f, frmFSS).txt_MasseSalariale_MS.Text = "1 000 000,00"
+                           ' Closed once this answer is over, so that Q01 gets its own.
+                           f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
                        End Sub)
+        Outils.Repondre(DialogResult.Yes)
         principal.CotisationAuFondsDesServicesDeSanteFSSToolStripMenuItem.PerformClick()
         Assert.Equal("2 345 678,90", Outils.Texte(relu))
+        Assert.True(Outils.Montre("Q01"))
+        Assert.Equal(1000000D, Taux.masseSalarialeFSS)
     End Sub
 
     <Fact>
@@ -190,8 +201,9 @@ Public Class PrincipalTests
         Attendre()
         principal.CascadeToolStripMenuItem.PerformClick()
         Assert.Equal(3, principal.MdiChildren.Length)
-        ' Close all: the FSS window closes once it has a payroll.
+        ' Close all: the FSS window closes once it has a payroll, saved after Q01.
         CType(Outils.Enfant(principal, "frmFSS"), frmFSS).txt_MasseSalariale_MS.Text = "100 000,00"
+        Outils.Repondre(DialogResult.Yes)
         principal.CloseAllToolStripMenuItem.PerformClick()
         Outils.Attendre()
         Assert.Empty(principal.MdiChildren)

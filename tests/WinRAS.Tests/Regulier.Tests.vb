@@ -35,6 +35,17 @@ Public Class RegulierTests
         fiche.txt_AvantagesImposables_G2.Text = "12,5"
         Outils.Quitter(fiche.txt_AvantagesImposables_G2)
         Assert.Equal("12,50", fiche.txt_AvantagesImposables_G2.Text)
+        ' A lone space reads as 0; a space after the decimal comma is refused.
+        fiche.txt_CotisationRPA_F1.Text = " "
+        Assert.Equal(0D, fiche.emploForm.CotisationRPA_F1)
+        fiche.txt_CotisationRPA_F1.Text = "12,"
+        Assert.True(Outils.Refuse(fiche.txt_CotisationRPA_F1, " "c))
+
+        ' A period count typed while line 16 holds an amount empties line 16 and is kept.
+        fiche.txt_DeductionLigne16_J.Text = "100,00"
+        fiche.txt_NombrePeriode_PRJ.Text = "10"
+        Assert.Equal("", fiche.txt_DeductionLigne16_J.Text)
+        Assert.Equal("10", fiche.txt_NombrePeriode_PRJ.Text)
 
         ' A bonus paid after the first pay needs the gross income since the start of the year.
         fiche.cob_PeriodeCourante_PC.SelectedIndex = 5

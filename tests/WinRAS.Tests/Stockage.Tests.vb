@@ -55,6 +55,30 @@ Public Class StockageTests
     End Sub
 
     <Fact>
+    Public Sub MontantsEcritsAvecUneVirguleMemeSiLaCultureAUnPoint()
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-CA")
+        Try
+            Dim emplo As New regulier
+            emplo.Nom = "Dion"
+            emplo.MontantLigne7_E = 11635.5D
+            emplo.ajouterRegulier()
+            Assert.Equal(11635.5D, outilXML.lireEmploye("Dion").MontantLigne7_E)
+
+            ' An amount that the record lacks is added by ModifierValeur in the same form.
+            Dim fichier As New Xml.XmlDocument
+            fichier.Load(outilXML.Strfilename)
+            Dim element As Xml.XmlNode = fichier.SelectSingleNode("//EMPLOYE/Gratification_B")
+            element.ParentNode.RemoveChild(element)
+            fichier.Save(outilXML.Strfilename)
+            Assert.True(outilXML.ModifierValeur("Dion", "Gratification_B", CStr(1200.5D)))
+            Assert.Equal(1200.5D, outilXML.lireEmploye("Dion").Gratification_B)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SuppressionNeRetireQueLaFicheNommee()
         For Each nom As String In New String() {"Audet", "Bélanger"}
             Dim emplo As New regulier
