@@ -102,7 +102,7 @@ Public Class frmFSS
                     ' The stored amount always uses a comma decimal with no grouping, whatever the
                     ' current culture; "1 234 567,50" is written as "1234567,50". This is reached
                     ' only after validerFenFSS passed, so the text is never empty.
-                    masseSalarialChildNode.InnerText = CStr(Decimal.Parse(txt_MasseSalariale_MS.Text, montantFormat)).Replace(".", ",")
+                    masseSalarialChildNode.InnerText = CStr(masseSalarialeSaisie()).Replace(".", ",")
                 ElseIf masseSalarialChildNode.LocalName = "impositionFinDec" Then
                     ' The loaded value is written back unchanged, as "True" or "False".
                     masseSalarialChildNode.InnerText = impositionFinDec
@@ -162,11 +162,7 @@ Public Class frmFSS
 
     Private Sub btn_fermer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles btn_fermer.Click
-        Dim masseSalariale As Decimal = masseSalarialeSaisie()
-
-        ' Only the amount is compared here; checkbox changes set isModif in CheckedChanged.
-        If masseSalariale <> Taux.masseSalarialeFSS Then isModif = True
-
+        ' FormClosing compares the amount, as for every other way of closing.
         Me.Close()
     End Sub
 
@@ -176,7 +172,8 @@ Public Class frmFSS
         ' Validation runs on every close, including the title bar button. An empty or zero amount,
         ' or the reduction at or above the threshold, keeps the form open.
         If validerFenFSS() Then e.Cancel = True
-        ' The amount is compared on every close too, so the title bar button also asks Q01.
+        ' The amount is compared on every close too, so the title bar button also asks Q01;
+        ' checkbox changes set isModif in CheckedChanged.
         If masseSalarialeSaisie() <> Taux.masseSalarialeFSS Then isModif = True
 
         If (isModif And Not e.Cancel) Then
