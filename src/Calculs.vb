@@ -1,5 +1,3 @@
-Imports ToolBox.Nombre
-Imports ToolBox.Application
 Imports System.Math
 Imports System.Globalization
 

@@ -1,4 +1,3 @@
-Imports WinRAS.predefinition
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class RptCommission1
     Inherits FormeImprimable

@@ -1,4 +1,3 @@
-Imports WinRAS.predefinition
 Public Class RptCommission1
     ''' <summary>
     ''' The base name must match this form's resource file. Strings are looked up for the current UI
