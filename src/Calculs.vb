@@ -8,7 +8,6 @@ Public Class Calculs
     ''' every later code text. English is the default.
     ''' </summary>
     Public Shared currentLangue As CultureInfo = New CultureInfo("en-CA")
-    Private Shared EnglishCulture As CultureInfo = New CultureInfo("en-CA")
     Private Shared FrenchCulture As CultureInfo = New CultureInfo("fr-CA")
 
     Public Shared Sub setCurrentLangue(ByRef newCultureInfo As CultureInfo)
@@ -825,7 +824,6 @@ Public Class Calculs
     Public Shared Function Calculer_Cotis_FSS_D2(ByRef Employe As employe) As Decimal
         '(Calcul de la cotisation au FSS employeur)
 
-        Dim exist As Boolean = False
         Dim exemptionFSS As Decimal
 
         'Déterminer le taux de l'exemption et des cotisations de la caisse santé (FSS)

@@ -44,8 +44,6 @@ Public Class GestionMessage
         End Set
     End Property
 
-    Private Shared activeChild As Form
-
     ''' <summary>
     ''' Shows the message identified by noMessage, such as Q01, E02 or I06, in the current
     ''' LanguageCulture and returns the user's answer. opt1 is inserted into the messages that name
@@ -211,8 +209,6 @@ Public Class GestionMessage
                     Case "E07"
                         result = CMessageBox.Show("La liste ne renferme aucun nom d'employé. (E07)", ("WinRAS " & Taux.anneeImposition & "." & Taux.version.ToString("D2")), MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                     Case "E20"
-                        ' The message text is continued onto the next line. The title argument is
-                        ' built the same way as in the single-line cases.
                         result = CMessageBox.Show("Vous devez sélectionner une période de paie courante sous l'onglet Renseignements généraux. (E20)",
                                                   ("WinRAS " & Taux.anneeImposition & "." & Taux.version.ToString("D2")), MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                     Case "E22"

@@ -56,9 +56,9 @@ Public Class RptCommission2
         lbl_creditLigne19.Text = RM.GetString("lbl_creditLigne19.Text")
         lbl_deducAnnuel2.Text = RM.GetString("lbl_deducAnnuel2.Text")
         ' The version is padded to two digits, so 3 gives "-03" before the closing ")".
-        lbl_ligne9.Text = RM.GetString("lbl_ligne9.Text") & Taux.anneeImposition & "-" & CType(Taux.version, Integer).ToString("D2") & ")"
+        lbl_ligne9.Text = RM.GetString("lbl_ligne9.Text") & Taux.anneeImposition & "-" & Taux.version.ToString("D2") & ")"
         lbl_aucunMontant.Text = RM.GetString("lbl_aucunMontant.Text")
-        lbl_ligne10.Text = RM.GetString("lbl_ligne10.Text") & Taux.anneeImposition & "-" & CType(Taux.version, Integer).ToString("D2") & ")"
+        lbl_ligne10.Text = RM.GetString("lbl_ligne10.Text") & Taux.anneeImposition & "-" & Taux.version.ToString("D2") & ")"
         lbl_ligne11.Text = RM.GetString("lbl_ligne11.Text")
         lbl_montBase.Text = RM.GetString("lbl_montBase.Text")
         lbl_montInscrit.Text = RM.GetString("lbl_montInscrit.Text")
@@ -68,7 +68,4 @@ Public Class RptCommission2
         lbl_pagination.Text = RM.GetString("lbl_pagination.Text")
     End Sub
 
-    Private Sub gb_RenseiForm_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gb_RenseiForm.Enter
-
-    End Sub
 End Class

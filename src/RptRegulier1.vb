@@ -31,10 +31,6 @@ Public Class RptRegulier1
 
     End Sub
 
-    Private Sub RptRegulier_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
-    End Sub
-
     ''' <summary>
     ''' The form is drawn at the page's top-left corner at its own size. Nothing scales it to the
     ''' printable area.

@@ -30,10 +30,6 @@ Public Class RptRegulier2
 
     End Sub
 
-    Private Sub RptRegulier_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
-    End Sub
-
     ''' <summary>
     ''' Renders the form at its own Width and Height into a bitmap and draws it at the page's (0,
     ''' 0). Nothing is scaled to fit the page. The same event args are returned.

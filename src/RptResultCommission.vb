@@ -118,11 +118,10 @@ Public Class RptResultCommission
         ' Unlike the other two rates, the FSS rate uses two decimals.
         lblRep_tauxCotisFSS_W.Text = Calcul_Taux_Cotis_FSS_W().ToString("P", deuxDigitFormat)
         cbRep_reducVerte_IW.Checked = reducVerteFSS_IW
-        ' Chr(32) is a space and Chr(46) is a period.
-        lbl_tauxAnneeImposable.Text = RM.GetString("lbl_tauxAnneeImposable.Text") & Chr(32) & anneeImposition & Chr(46)
+        lbl_tauxAnneeImposable.Text = RM.GetString("lbl_tauxAnneeImposable.Text") & " " & anneeImposition & "."
         ' The title is the resource text, the tax year, a period, then the version padded to two
         ' digits, e.g. 5 becomes "05".
-        lbl_Titre.Text = RM.GetString("lbl_Titre.Text") & anneeImposition & Chr(46) & version.ToString("D2")
+        lbl_Titre.Text = RM.GetString("lbl_Titre.Text") & anneeImposition & "." & version.ToString("D2")
     End Sub
 
     Private Sub btn_fermer_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_fermer.MouseHover
@@ -168,8 +167,7 @@ Public Class RptResultCommission
         ' confirmed. Printing happens only on OK.
         PrintDialog.PrinterSettings = frmMain.Printer
         PrintDialog.UseEXDialog = True
-        Dim Result As DialogResult = PrintDialog.ShowDialog
-        If Result = Windows.Forms.DialogResult.OK Then
+        If PrintDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             frmMain.Printer = PrintDialog.PrinterSettings
             imprimer()
         Else
@@ -266,12 +264,12 @@ Public Class RptResultCommission
         lbl_RQAP.Text = RM.GetString("lbl_RQAP.Text")
         lbl_RRQ.Text = RM.GetString("lbl_RRQ.Text")
         lbl_taux.Text = RM.GetString("lbl_taux.Text")
-        lbl_tauxAnneeImposable.Text = RM.GetString("lbl_tauxAnneeImposable.Text") & Chr(32) & anneeImposition & Chr(46)
+        lbl_tauxAnneeImposable.Text = RM.GetString("lbl_tauxAnneeImposable.Text") & " " & anneeImposition & "."
         lbl_tauxCotisFSS.Text = RM.GetString("lbl_tauxCotisFSS.Text")
         lbl_tauxCotisRQAP.Text = RM.GetString("lbl_tauxCotisRQAP.Text")
         lbl_tauxCotisRRQ.Text = RM.GetString("lbl_tauxCotisRRQ.Text")
         lbl_totalCotis.Text = RM.GetString("lbl_totalCotis.Text")
-        lbl_Titre.Text = RM.GetString("lbl_Titre.Text") & anneeImposition & Chr(46) & version.ToString("D2")
+        lbl_Titre.Text = RM.GetString("lbl_Titre.Text") & anneeImposition & "." & version.ToString("D2")
         lbl_sousTitre1.Text = RM.GetString("lbl_sousTitre1.Text")
         lbl_sousTitre2.Text = RM.GetString("lbl_sousTitre2.Text")
         lbl_reducVerte.Text = RM.GetString("lbl_reducVerte.Text")

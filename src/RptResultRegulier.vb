@@ -208,14 +208,12 @@ Public Class RptResultRegulier
 
     Private Sub btn_imprimer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_imprimer.Click
 
-        Dim resultat As DialogResult
         PrintDialog.PrinterSettings = frmMain.Printer
         PrintDialog.UseEXDialog = True
-        resultat = PrintDialog.ShowDialog()
 
         ' The settings go back to frmMain in both branches, so a changed printer is kept even when
         ' the dialog is cancelled.
-        If resultat = Windows.Forms.DialogResult.OK Then            '¦ Si l'utilisateur a cliquer sur le bouton Imprimer dans la boite de dialogue
+        If PrintDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then            '¦ Si l'utilisateur a cliquer sur le bouton Imprimer dans la boite de dialogue
             frmMain.Printer = PrintDialog.PrinterSettings
             imprimer()
         Else

@@ -66,7 +66,6 @@ Partial Public Class frmCommission
 #Region "Déclaration des Attributs du Form frmCommission"
     '**********************************ATTRIBUTS PRIVEES
     '----------Employer---------
-    '----------002---------
     Private tabModif As Hashtable
     '**********************************PROPRIETES
     '----------Employer---------
@@ -108,7 +107,6 @@ Partial Public Class frmCommission
     End Property
 
     '**********************************AUTRES
-    '----------004---------
     Private RM As New Resources.ResourceManager("WinRAS.frmCommission", GetType(frmCommission).Assembly)
 #End Region
 

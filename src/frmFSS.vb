@@ -204,10 +204,9 @@ Public Class frmFSS
             AuMoinsUneErreur = True
         End If
 
-        Dim masseSalarialeTemp = masseSalarialeSaisie()
         ' The reduction is allowed only below borne2FSS. Unticking it here fires CheckedChanged,
         ' which marks the form modified.
-        If (masseSalarialeTemp >= Taux.borne2FSS And cb_reducVerteFSS_IW.Checked) Then
+        If (masseSalarialeSaisie() >= Taux.borne2FSS And cb_reducVerteFSS_IW.Checked) Then
             GestionMessage.AfficherMessage(Me, "E71", CStr(Taux.borne2FSS), "**Opt2**")
             cb_reducVerteFSS_IW.Checked = False
             AuMoinsUneErreur = True

@@ -733,14 +733,12 @@ Public Class frmMain
 
     Private Sub PrintToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripButton.Click, PrintToolStripMenuItem.Click
         Dim pd As New System.Drawing.Printing.PrintDocument
-        Dim rs As System.Windows.Forms.DialogResult
 
         Try
 
             Me.PrintDialog.PrinterSettings = Me.Printer
             Me.PrintDialog.UseEXDialog = True
-            rs = Me.PrintDialog.ShowDialog
-            If rs = Windows.Forms.DialogResult.OK Then
+            If Me.PrintDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Me.Printer = Me.PrintDialog.PrinterSettings
                 pd.PrinterSettings = Me.Printer
                 If Me.ActiveMdiChild.Name = "frmRegulier" Then
@@ -1005,9 +1003,7 @@ Public Class frmMain
 
 
     Private Sub IndesDesFormulairesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndesDesFormulairesToolStripMenuItem.Click
-        Dim monLiensFormulaire As String
-        monLiensFormulaire = Me.RMmain.GetString("indexFormulaire.Text")
-        System.Diagnostics.Process.Start(monLiensFormulaire)
+        System.Diagnostics.Process.Start(Me.RMmain.GetString("indexFormulaire.Text"))
 
     End Sub
 

@@ -175,7 +175,7 @@ Partial Public Class frmRegulier
         ' The title is the resource text alone, plus " - " and the name only when the name box is
         ' not empty and DocExistant is true. For a new document the title has no name even if one
         ' is typed.
-        Text = RM.GetString("Me.Text").Substring(0, Len(RM.GetString("Me.Text"))) & If(Not txt_Nom.Text = "" And DocExistant, " - " & txt_Nom.Text, "") 'Changer le nom de la fenetre
+        Text = RM.GetString("Me.Text") & If(Not txt_Nom.Text = "" And DocExistant, " - " & txt_Nom.Text, "") 'Changer le nom de la fenetre
 
         'Aligner les champs
         Dim longeur As Integer

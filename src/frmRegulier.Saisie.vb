@@ -350,7 +350,7 @@ Partial Public Class frmRegulier
         cbx_Indicateur_Gestion.Checked = Me.employe.Indicateur_Gestion
         ' The title is the resource text, with " - " and the name added only for a saved record
         ' that has a name.
-        Me.Text = RM.GetString("Me.Text").Substring(0, Len(RM.GetString("Me.Text"))) + If(Me.txt_Nom.Text <> "" And DocExistant = True, " - " + Me.txt_Nom.Text, "")
+        Me.Text = RM.GetString("Me.Text") + If(Me.txt_Nom.Text <> "" And DocExistant = True, " - " + Me.txt_Nom.Text, "")
         resetEnregistrement()
         rafraichir = False
 
@@ -437,7 +437,7 @@ Partial Public Class frmRegulier
                         ' Once saved, the name is the record key and is locked, as for a record
                         ' opened from the list.
                         txt_Nom.Enabled = False
-                        Me.Text = RM.GetString("Me.Text").Substring(0, Len(RM.GetString("Me.Text"))) + If(Me.txt_Nom.Text <> "" And DocExistant = True, " - " + Me.txt_Nom.Text, "")
+                        Me.Text = RM.GetString("Me.Text") + If(Me.txt_Nom.Text <> "" And DocExistant = True, " - " + Me.txt_Nom.Text, "")
                     Else
                         txt_Nom.SelectAll()
                     End If
@@ -455,7 +455,7 @@ Partial Public Class frmRegulier
                     resetEnregistrement()
                     txt_Nom.Enabled = False
 
-                    Me.Text = RM.GetString("Me.Text").Substring(0, Len(RM.GetString("Me.Text"))) + If(Me.txt_Nom.Text <> "" And DocExistant = True, " - " + Me.txt_Nom.Text, "")
+                    Me.Text = RM.GetString("Me.Text") + If(Me.txt_Nom.Text <> "" And DocExistant = True, " - " + Me.txt_Nom.Text, "")
                 End If
 
             Else
@@ -526,7 +526,7 @@ Partial Public Class frmRegulier
             Handles txt_CotisationConventionRetraite_F3.Leave, txt_CotisationRPA_F1.Leave, txt_CotisationRQAP_A6.Leave, txt_CotisationRRQ_A5.Leave, txt_CreditAnnuelMRQ_K1.Leave, txt_CreditAuthoriseApresDebutAnnee_K2.Leave, txt_DeducAchatTitres_F8.Leave, txt_DeductionAnnuelleMRQ_J1.Leave, txt_DeductionAuthoriseeApresDebutAnnee_J2.Leave, txt_DeductionEmploi_H.Leave, txt_DeductionEmploiRetenu_H1.Leave, txt_DeductionLigne11_L.Leave, txt_DeductionLigne16_J.Leave, txt_DeductionLigne19_J3.Leave, txt_DeductRegEloigne_F7.Leave, txt_DeductRIC_F6.Leave, txt_Etranger_F5.Leave, txt_MontantFondaction_Q1.Leave, txt_MontantFTQ_Q.Leave, txt_PartRenumerationCFI_F4.Leave, txt_RevenuBrut_GG1.Leave, txt_RevenuNonAssujettisEmploi_EXH.Leave, txt_SalaireNonadmissibleRQAP_EXS4.Leave, txt_SalaireDebutAnnee_GB1.Leave, txt_SalaireNonadmissibleRRQ_EXS3.Leave, txt_SalaireParPaie_GB2.Leave, txt_SalaireRegulier_G1.Leave, txt_SommesPeriode_GF1r.Leave, txt_SommesRetenues_F1r.Leave, txt_SommesRetenus_GF1.Leave, txt_VersementEpargneRetraite_F2.Leave, txt_VolonEpargRetraite_F9.Leave, txt_RevenusRetraite_G1r.Leave, txt_AvantagesImposables_G2.Leave
 
         ''Si le textBox ne contiens pas de valeur, remet a null
-        If CType(sender, TextBox).Text.Trim() = "" Or CType(sender, TextBox).Text.Trim() = "," Or CType(sender, TextBox).Text.Trim() = "." Or CType(sender, TextBox).Text.Trim() = CStr(0) And CType(sender, TextBox).Name <> "txt_DeductionEmploi_H" Then
+        If CType(sender, TextBox).Text.Trim() = "" Or CType(sender, TextBox).Text.Trim() = "," Or CType(sender, TextBox).Text.Trim() = "." Or CType(sender, TextBox).Text.Trim() = "0" And CType(sender, TextBox).Name <> "txt_DeductionEmploi_H" Then
             ' VB gives And priority over Or, so the txt_DeductionEmploi_H exemption applies only
             ' to the "0" test. An empty box or a lone "," or "." is blanked in every field, that
             ' one included.
@@ -548,7 +548,7 @@ Partial Public Class frmRegulier
 
         ' An empty box or "0" is shown empty. Otherwise the value is shown without decimals, for
         ' example "12345" as "12 345".
-        If CType(sender, TextBox).Text = "" Or CType(sender, TextBox).Text = CStr(0) Then
+        If CType(sender, TextBox).Text = "" Or CType(sender, TextBox).Text = "0" Then
             CType(sender, TextBox).Text = ""
         Else
             CType(sender, TextBox).Text = Decimal.Parse(CType(sender, TextBox).Text.Trim(), montantFormat).ToString("N", entierFormat)
@@ -611,8 +611,8 @@ Partial Public Class frmRegulier
     Private Sub NumPeriodePaie_Changement(ByVal sender As Object, ByVal e As System.EventArgs) Handles cob_PeriodeCourante_PC.SelectedIndexChanged
         ' SelectedValue is the period number as text, one more than SelectedIndex. CType gives 0
         ' when nothing is selected. Both boxes get the same value.
-        txt_NombrePeriodeAvantFinAnnee_PRJ1K1.Text = Str((Calculs.Calculer_Periode(cob_PeriodePaie_P.SelectedIndex, CType(cob_PeriodeCourante_PC.SelectedValue, Integer))))
-        txt_NombrePeriode_PRJ.Text = Str((Calculs.Calculer_Periode(cob_PeriodePaie_P.SelectedIndex, CType(cob_PeriodeCourante_PC.SelectedValue, Integer))))
+        txt_NombrePeriodeAvantFinAnnee_PRJ1K1.Text = Str(Calculs.Calculer_Periode(cob_PeriodePaie_P.SelectedIndex, CType(cob_PeriodeCourante_PC.SelectedValue, Integer)))
+        txt_NombrePeriode_PRJ.Text = Str(Calculs.Calculer_Periode(cob_PeriodePaie_P.SelectedIndex, CType(cob_PeriodeCourante_PC.SelectedValue, Integer)))
 
         ' Choosing the first period empties and disables these fields. Any other selection, or a
         ' list rebuild, only re-enables them. Emptying a box also sets its property to zero and
@@ -808,7 +808,6 @@ Partial Public Class frmRegulier
     Private Sub validerEntier_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_MontantLigne9_E2.KeyPress, txt_MontantLigne7_E.KeyPress
         'Variable
         Dim carInvalide As Boolean = False
-        Dim carExiste As Boolean = False
 
         'condition de la validation
         If (Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57) _

@@ -229,8 +229,4 @@ Partial Public Class frmRegulier
     Public Event DocumentEnregistrer As DocumentEnregistrerEventHandler
     Public Event ErreurMessage As ErreurMessageEventHandler
 
-#Region "Propriétés"
-
-#End Region
-
 End Class

@@ -9,14 +9,11 @@ Imports System.Reflection
 ''' </summary>
 Public Class outilXML
     Public Shared Strfilename As String
-    Private Shared _ajouterEmploye As Boolean
     ''' <summary>
     ''' In fr-CA the decimal separator is a comma. Amounts are written with commas and parsed back
     ''' with this culture.
     ''' </summary>
     Private Shared montantFormat As Globalization.CultureInfo = New Globalization.CultureInfo("fr-CA")
-
-    Private Shared DEFAULT_CONFIG_FILE As String = String.Concat(Application.StartupPath, "\Taux.XML")
 
     Public Shared Function lireTousEmploye() As List(Of Object)
         'on ouvre le fichier XML et on récupère la liste des employé
@@ -265,7 +262,6 @@ Public Class outilXML
         'on ouvre le fichier XML et on recupere la liste des employe
 
         Dim xmlEmploye As XmlDocument = New XmlDocument
-        Dim persoTrouve As Boolean = False
         Dim employeTrouve As Boolean = False
         Dim empCharge As regulier = New regulier
         ' Nom is set first because the loop compares against it. When no record matches, the
@@ -309,10 +305,6 @@ Public Class outilXML
                     End If
                 End If
             Next
-            If persoTrouve Then
-                Exit For
-            End If
-
         Next
 
         Return empCharge
@@ -323,7 +315,6 @@ Public Class outilXML
         'on ouvre le fichier XML et on recupere la liste des employe
 
         Dim xmlEmploye As XmlDocument = New XmlDocument
-        Dim persoTrouve As Boolean = False
         Dim employeTrouve As Boolean = False
         Dim empCharge As commission = New commission
         empCharge.Nom = nom
@@ -356,10 +347,6 @@ Public Class outilXML
                     End If
                 End If
             Next
-            If persoTrouve Then
-                Exit For
-            End If
-
         Next
 
         Return empCharge

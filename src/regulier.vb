@@ -252,7 +252,7 @@ Public Class regulier
     ''' Writes the base employee first and the regular record only if that succeeds. A False result
     ''' means either step failed, so the base record may already be saved.
     ''' </summary>
-    Public Overloads Function ajouterRegulier() As Boolean
+    Public Function ajouterRegulier() As Boolean
         Dim reussie As Boolean = False
         'Ajout du nouvel employé
         If MyBase.ajouterEmploye Then
