@@ -316,26 +316,26 @@ Public Class Calculs
         '(Traitements antérieurs à la période de paie en cours, rémunération de base)
 
         Dim TauxCredit As Decimal
-        Dim SalaireDebutAnnee As Decimal
-        Dim CoeffVariable As Decimal
+        Dim RevenuBareme As Decimal
+        Dim AjustementRevenu As Decimal
 
         If Employe.Categorie Then 'Cas d'un salarié
             TauxCredit = Taux.tauxCreditreg
-            SalaireDebutAnnee = CType(Employe, regulier).SalaireDebutAnnee_GB1
-            CoeffVariable = CType(Employe, regulier).SalaireDebutAnnee_GB1 - CType(Employe, regulier).SommesPeriode_GF1r
+            RevenuBareme = CType(Employe, regulier).SalaireDebutAnnee_GB1
+            AjustementRevenu = CType(Employe, regulier).SalaireDebutAnnee_GB1 - CType(Employe, regulier).SommesPeriode_GF1r
         Else
             TauxCredit = Taux.tauxCreditcom
         End If
 
         'Arrondir GI1 à deux décimales
-        SalaireDebutAnnee = Arrondir(Calculer_GI1(Employe) + SalaireDebutAnnee, 2)
-        Dim ImpotSalaire As Decimal
+        RevenuBareme = Arrondir(Calculer_GI1(Employe) + RevenuBareme, 2)
+        Dim TauxImpot As Decimal
         Dim ConstanteRedress As Decimal
-        Bareme_Impot(SalaireDebutAnnee, ImpotSalaire, ConstanteRedress, Employe.Categorie)
+        Bareme_Impot(RevenuBareme, TauxImpot, ConstanteRedress, Employe.Categorie)
 
 
         'Aller chercher la valeur absolue de Y
-        Calculer_GY1 = ImpotSalaire * (Calculer_GI1(Employe) + CoeffVariable) - ConstanteRedress - Calculer_K1(Employe) - TauxCredit * Calculer_E(Employe) - (Taux.tauxCreditFTQ * (CType(Calculer_Periode(Employe.PeriodePaie_P), Decimal) * Employe.MontantFTQ_Q)) - (Taux.tauxCreditFondaction * (CType(Calculer_Periode(Employe.PeriodePaie_P), Decimal) * Employe.MontantFondaction_Q1))
+        Calculer_GY1 = TauxImpot * (Calculer_GI1(Employe) + AjustementRevenu) - ConstanteRedress - Calculer_K1(Employe) - TauxCredit * Calculer_E(Employe) - (Taux.tauxCreditFTQ * (CType(Calculer_Periode(Employe.PeriodePaie_P), Decimal) * Employe.MontantFTQ_Q)) - (Taux.tauxCreditFondaction * (CType(Calculer_Periode(Employe.PeriodePaie_P), Decimal) * Employe.MontantFondaction_Q1))
 
         If Calculer_GY1 < 0 Then Calculer_GY1 = 0
 
@@ -344,25 +344,25 @@ Public Class Calculs
     Private Shared Function Calculer_GY2(ByRef Employe As employe) As Decimal
         '(y compris la paie en cours)
         Dim TauxCredit As Decimal
-        Dim SalaireDebutAnnee As Decimal
-        Dim CoeffVariable As Decimal
+        Dim RevenuBareme As Decimal
+        Dim AjustementRevenu As Decimal
 
         If Employe.Categorie Then 'Cas d'un salarié
             TauxCredit = Taux.tauxCreditreg
-            SalaireDebutAnnee = CType(Employe, regulier).SalaireDebutAnnee_GB1 + CType(Employe, regulier).SalaireParPaie_GB2
-            CoeffVariable = CType(Employe, regulier).SalaireDebutAnnee_GB1 - CType(Employe, regulier).SommesPeriode_GF1r + CType(Employe, regulier).SalaireParPaie_GB2 - CType(Employe, regulier).SommesRetenues_F1r
+            RevenuBareme = CType(Employe, regulier).SalaireDebutAnnee_GB1 + CType(Employe, regulier).SalaireParPaie_GB2
+            AjustementRevenu = CType(Employe, regulier).SalaireDebutAnnee_GB1 - CType(Employe, regulier).SommesPeriode_GF1r + CType(Employe, regulier).SalaireParPaie_GB2 - CType(Employe, regulier).SommesRetenues_F1r
         Else
             TauxCredit = Taux.tauxCreditcom
         End If
 
         'Arrondir GI1 à deux décimales
-        SalaireDebutAnnee = Arrondir(Calculer_GI1(Employe) + SalaireDebutAnnee, 2)
-        Dim ImpotSalaire As Decimal
+        RevenuBareme = Arrondir(Calculer_GI1(Employe) + RevenuBareme, 2)
+        Dim TauxImpot As Decimal
         Dim ConstanteRedress As Decimal
-        Bareme_Impot(SalaireDebutAnnee, ImpotSalaire, ConstanteRedress, Employe.Categorie)
+        Bareme_Impot(RevenuBareme, TauxImpot, ConstanteRedress, Employe.Categorie)
 
         'Aller chercher la valeur absolue de Y
-        Calculer_GY2 = ImpotSalaire * (Calculer_GI1(Employe) + CoeffVariable) - ConstanteRedress - Calculer_K1(Employe) - TauxCredit * Calculer_E(Employe) - (Taux.tauxCreditFTQ * (CType(Calculer_Periode(Employe.PeriodePaie_P), Decimal) * Employe.MontantFTQ_Q)) - (Taux.tauxCreditFondaction * (CType(Calculer_Periode(Employe.PeriodePaie_P), Decimal) * Employe.MontantFondaction_Q1))
+        Calculer_GY2 = TauxImpot * (Calculer_GI1(Employe) + AjustementRevenu) - ConstanteRedress - Calculer_K1(Employe) - TauxCredit * Calculer_E(Employe) - (Taux.tauxCreditFTQ * (CType(Calculer_Periode(Employe.PeriodePaie_P), Decimal) * Employe.MontantFTQ_Q)) - (Taux.tauxCreditFondaction * (CType(Calculer_Periode(Employe.PeriodePaie_P), Decimal) * Employe.MontantFondaction_Q1))
 
         If Calculer_GY2 < 0 Then Calculer_GY2 = 0
 
@@ -741,24 +741,24 @@ Public Class Calculs
 
 
         Dim Montant As Decimal
-        Dim myProvider As CultureInfo = New CultureInfo("fr-CA")
+        Dim entierFormat As CultureInfo = New CultureInfo("fr-CA")
         ' The fr-CA format with no decimals is used for the amounts in both languages, so the
         ' separators do not follow currentLangue.
-        myProvider.NumberFormat.NumberDecimalDigits = 0
+        entierFormat.NumberFormat.NumberDecimalDigits = 0
         Calculer_CodeRetenues_O = ""
         Dim separateur As String = ""
-        Dim separateurA As String = ""
-        Dim separateurB As String = ""
+        Dim suffixeMoins As String = ""
+        Dim suffixePlus As String = ""
         ' CultureInfo.Equals matches on the culture name, so only fr-CA selects French. Any other
         ' culture, fr-FR included, gets the English wording.
         If currentLangue.Equals(FrenchCulture) Then
             separateur = " à "
-            separateurA = " et moins"
-            separateurB = " et plus"
+            suffixeMoins = " et moins"
+            suffixePlus = " et plus"
         Else
             separateur = " to "
-            separateurA = " and less"
-            separateurB = " and more"
+            suffixeMoins = " and less"
+            suffixePlus = " and more"
         End If
         ' Montant de la cotisation RPA pour le calcul du code de retenu'
         ' Note que l'on passe E car la cotisation additionelle a déjà été ajoutée à E,
@@ -773,48 +773,48 @@ Public Class Calculs
             ' Each code covers its floor through one cent under the next floor. The label's upper
             ' bound shows the next floor minus 1.
             If Montant >= Taux.codeRetenuA And Montant <= (Taux.codeRetenuB - 0.01D) Then
-                Calculer_CodeRetenues_O = "A :      " & (Taux.codeRetenuB - 1).ToString("N", myProvider) & separateurA
+                Calculer_CodeRetenues_O = "A :      " & (Taux.codeRetenuB - 1).ToString("N", entierFormat) & suffixeMoins
             ElseIf Montant >= Taux.codeRetenuB And Montant <= (Taux.codeRetenuC - 0.01D) Then
-                Calculer_CodeRetenues_O = "B :     " & (Taux.codeRetenuB).ToString("N", myProvider) & separateur & (Taux.codeRetenuC - 1).ToString("N", myProvider)
+                Calculer_CodeRetenues_O = "B :     " & (Taux.codeRetenuB).ToString("N", entierFormat) & separateur & (Taux.codeRetenuC - 1).ToString("N", entierFormat)
 
             ElseIf Montant >= Taux.codeRetenuC And Montant <= (Taux.codeRetenuD - 0.01D) Then
-                Calculer_CodeRetenues_O = "C :   " & (Taux.codeRetenuC).ToString("N", myProvider) & separateur & (Taux.codeRetenuD - 1).ToString("N", myProvider)
+                Calculer_CodeRetenues_O = "C :   " & (Taux.codeRetenuC).ToString("N", entierFormat) & separateur & (Taux.codeRetenuD - 1).ToString("N", entierFormat)
             ElseIf Montant >= Taux.codeRetenuD And Montant <= (Taux.codeRetenuE - 0.01D) Then
-                Calculer_CodeRetenues_O = "D :   " & (Taux.codeRetenuD).ToString("N", myProvider) & separateur & (Taux.codeRetenuE - 1).ToString("N", myProvider)
+                Calculer_CodeRetenues_O = "D :   " & (Taux.codeRetenuD).ToString("N", entierFormat) & separateur & (Taux.codeRetenuE - 1).ToString("N", entierFormat)
             ElseIf Montant >= Taux.codeRetenuE And Montant <= (Taux.codeRetenuF - 0.01D) Then
-                Calculer_CodeRetenues_O = "E :   " & (Taux.codeRetenuE).ToString("N", myProvider) & separateur & (Taux.codeRetenuF - 1).ToString("N", myProvider)
+                Calculer_CodeRetenues_O = "E :   " & (Taux.codeRetenuE).ToString("N", entierFormat) & separateur & (Taux.codeRetenuF - 1).ToString("N", entierFormat)
 
             ElseIf Montant >= Taux.codeRetenuF And Montant <= (Taux.codeRetenuG - 0.01D) Then
-                Calculer_CodeRetenues_O = "F :   " & (Taux.codeRetenuF).ToString("N", myProvider) & separateur & (Taux.codeRetenuG - 1).ToString("N", myProvider)
+                Calculer_CodeRetenues_O = "F :   " & (Taux.codeRetenuF).ToString("N", entierFormat) & separateur & (Taux.codeRetenuG - 1).ToString("N", entierFormat)
 
             ElseIf Montant >= Taux.codeRetenuG And Montant <= (Taux.codeRetenuH - 0.01D) Then
-                Calculer_CodeRetenues_O = "G :  " & (Taux.codeRetenuG).ToString("N", myProvider) & separateur & (Taux.codeRetenuH - 1).ToString("N", myProvider)
+                Calculer_CodeRetenues_O = "G :  " & (Taux.codeRetenuG).ToString("N", entierFormat) & separateur & (Taux.codeRetenuH - 1).ToString("N", entierFormat)
             ElseIf Montant >= Taux.codeRetenuH And Montant <= (Taux.codeRetenuI - 0.01D) Then
-                Calculer_CodeRetenues_O = "H :   " & (Taux.codeRetenuH).ToString("N", myProvider) & separateur & (Taux.codeRetenuI - 1).ToString("N", myProvider)
+                Calculer_CodeRetenues_O = "H :   " & (Taux.codeRetenuH).ToString("N", entierFormat) & separateur & (Taux.codeRetenuI - 1).ToString("N", entierFormat)
 
             ElseIf Montant >= Taux.codeRetenuI And Montant <= (Taux.codeRetenuJ - 0.01D) Then
-                Calculer_CodeRetenues_O = "I :   " & (Taux.codeRetenuI).ToString("N", myProvider) & separateur & (Taux.codeRetenuJ - 1).ToString("N", myProvider)
+                Calculer_CodeRetenues_O = "I :   " & (Taux.codeRetenuI).ToString("N", entierFormat) & separateur & (Taux.codeRetenuJ - 1).ToString("N", entierFormat)
 
             ElseIf Montant >= Taux.codeRetenuJ And Montant <= (Taux.codeRetenuK - 0.01D) Then
-                Calculer_CodeRetenues_O = "J :   " & (Taux.codeRetenuJ).ToString("N", myProvider) & separateur & (Taux.codeRetenuK - 1).ToString("N", myProvider)
+                Calculer_CodeRetenues_O = "J :   " & (Taux.codeRetenuJ).ToString("N", entierFormat) & separateur & (Taux.codeRetenuK - 1).ToString("N", entierFormat)
 
             ElseIf Montant >= Taux.codeRetenuK And Montant <= (Taux.codeRetenuL - 0.01D) Then
-                Calculer_CodeRetenues_O = "K :   " & (Taux.codeRetenuK).ToString("N", myProvider) & separateur & (Taux.codeRetenuL - 1).ToString("N", myProvider)
+                Calculer_CodeRetenues_O = "K :   " & (Taux.codeRetenuK).ToString("N", entierFormat) & separateur & (Taux.codeRetenuL - 1).ToString("N", entierFormat)
 
             ElseIf Montant >= Taux.codeRetenuL And Montant <= (Taux.codeRetenuM - 0.01D) Then
-                Calculer_CodeRetenues_O = "L :   " & (Taux.codeRetenuL).ToString("N", myProvider) & separateur & (Taux.codeRetenuM - 1).ToString("N", myProvider)
+                Calculer_CodeRetenues_O = "L :   " & (Taux.codeRetenuL).ToString("N", entierFormat) & separateur & (Taux.codeRetenuM - 1).ToString("N", entierFormat)
 
 
             ElseIf Montant >= Taux.codeRetenuM And Montant <= (Taux.codeRetenuN - 0.01D) Then
-                Calculer_CodeRetenues_O = "M :   " & (Taux.codeRetenuM).ToString("N", myProvider) & separateur & (Taux.codeRetenuN - 1).ToString("N", myProvider)
+                Calculer_CodeRetenues_O = "M :   " & (Taux.codeRetenuM).ToString("N", entierFormat) & separateur & (Taux.codeRetenuN - 1).ToString("N", entierFormat)
 
 
             ElseIf Montant >= Taux.codeRetenuN And Montant <= (Taux.codeRetenuO - 0.01D) Then
-                Calculer_CodeRetenues_O = "N :   " & (Taux.codeRetenuN).ToString("N", myProvider) & separateur & (Taux.codeRetenuO - 1).ToString("N", myProvider)
+                Calculer_CodeRetenues_O = "N :   " & (Taux.codeRetenuN).ToString("N", entierFormat) & separateur & (Taux.codeRetenuO - 1).ToString("N", entierFormat)
 
 
             Else
-                Calculer_CodeRetenues_O = "O :      " & (Taux.codeRetenuO).ToString("N", myProvider) & separateurB
+                Calculer_CodeRetenues_O = "O :      " & (Taux.codeRetenuO).ToString("N", entierFormat) & suffixePlus
             End If
 
         End If

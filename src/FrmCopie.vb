@@ -27,14 +27,14 @@ Public Class frmCopie
     ''' Re-enables the main window on every way of closing: the close button, a successful save or
     ''' the window frame.
     ''' </summary>
-    Private Sub FrmRenommer_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmCopie_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         RaiseEvent enabledFormPrincipal(True)
     End Sub
 
     ''' <summary>
     ''' The main window stays disabled while this dialog is open.
     ''' </summary>
-    Private Sub FrmRenommer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCopie_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         RaiseEvent enabledFormPrincipal(False)
     End Sub
 
@@ -81,7 +81,7 @@ Public Class frmCopie
     ''' Runs when focus leaves the field. The Catch branch handles a non-numeric character, which
     ''' CType rejects by throwing, and it shows the same error without moving focus back.
     ''' </summary>
-    Private Sub txt_NAS_Validating(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_NAS.Leave
+    Private Sub txt_NAS_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_NAS.Leave
         Try
             If Not Valider_NAS() Then
                 GestionMessage.AfficherMessage(Me, "E03", "**Opt1**", "**Opt2**")
@@ -100,56 +100,56 @@ Public Class frmCopie
     Private Function Valider_NAS() As Boolean
 
         Dim valid As Boolean = False
-        Dim ch As Integer
-        Dim PP As Integer
-        Dim DP As Integer
-        Dim ch2 As Integer
-        Dim D As Integer
-        Dim U As Integer
-        Dim ch3 As Integer
-        Dim R As Integer
-        Dim S As Integer
+        Dim n0 As Integer
+        Dim n1 As Integer
+        Dim n2 As Integer
+        Dim n4 As Integer
+        Dim n5 As Integer
+        Dim n6 As Integer
+        Dim n8 As Integer
+        Dim n9 As Integer
+        Dim n10 As Integer
 
         If txt_NAS.Text.Trim = "" Then
             valid = True
         Else
             ' A non-digit character makes CType throw rather than return False.
             If txt_NAS.Text.Length = 11 Then
-                ch = CType(Mid(txt_NAS.Text, 1, 1), Integer)
-                PP = CType(Mid(txt_NAS.Text, 2, 1), Integer)
-                DP = CType(Mid(txt_NAS.Text, 3, 1), Integer)
-                ch2 = CType(Mid(txt_NAS.Text, 5, 1), Integer)
-                D = CType(Mid(txt_NAS.Text, 6, 1), Integer)
-                U = CType(Mid(txt_NAS.Text, 7, 1), Integer)
-                ch3 = CType(Mid(txt_NAS.Text, 9, 1), Integer)
-                R = CType(Mid(txt_NAS.Text, 10, 1), Integer)
-                S = CType(Mid(txt_NAS.Text, 11, 1), Integer)
+                n0 = CType(Mid(txt_NAS.Text, 1, 1), Integer)
+                n1 = CType(Mid(txt_NAS.Text, 2, 1), Integer)
+                n2 = CType(Mid(txt_NAS.Text, 3, 1), Integer)
+                n4 = CType(Mid(txt_NAS.Text, 5, 1), Integer)
+                n5 = CType(Mid(txt_NAS.Text, 6, 1), Integer)
+                n6 = CType(Mid(txt_NAS.Text, 7, 1), Integer)
+                n8 = CType(Mid(txt_NAS.Text, 9, 1), Integer)
+                n9 = CType(Mid(txt_NAS.Text, 10, 1), Integer)
+                n10 = CType(Mid(txt_NAS.Text, 11, 1), Integer)
 
                 ' The 2nd, 4th, 6th and 8th digits are doubled. A result of 10 or more is replaced
                 ' by the sum of its digits, so 7 becomes 14 and then 1+4 = 5.
-                PP = PP * 2
-                If PP >= 10 Then
-                    PP = CType(Mid(PP, 1, 1), Integer) + CType(Mid(PP, 2, 1), Integer)
+                n1 = n1 * 2
+                If n1 >= 10 Then
+                    n1 = CType(Mid(n1, 1, 1), Integer) + CType(Mid(n1, 2, 1), Integer)
                 End If
 
-                ch2 = ch2 * 2
-                If ch2 >= 10 Then
-                    ch2 = CType(Mid(ch2, 1, 1), Integer) + CType(Mid(ch2, 2, 1), Integer)
+                n4 = n4 * 2
+                If n4 >= 10 Then
+                    n4 = CType(Mid(n4, 1, 1), Integer) + CType(Mid(n4, 2, 1), Integer)
                 End If
 
-                U = U * 2
-                If U >= 10 Then
-                    U = CType(Mid(U, 1, 1), Integer) + CType(Mid(U, 2, 1), Integer)
+                n6 = n6 * 2
+                If n6 >= 10 Then
+                    n6 = CType(Mid(n6, 1, 1), Integer) + CType(Mid(n6, 2, 1), Integer)
                 End If
 
-                R = R * 2
-                If R >= 10 Then
-                    R = CType(Mid(R, 1, 1), Integer) + CType(Mid(R, 2, 1), Integer)
+                n9 = n9 * 2
+                If n9 >= 10 Then
+                    n9 = CType(Mid(n9, 1, 1), Integer) + CType(Mid(n9, 2, 1), Integer)
                 End If
 
                 ' The number passes only when the total of the nine adjusted digits is a multiple
                 ' of 10.
-                Dim Total As Integer = ch + PP + DP + ch2 + D + U + ch3 + R + S
+                Dim Total As Integer = n0 + n1 + n2 + n4 + n5 + n6 + n8 + n9 + n10
                 If Total Mod 10 = 0 Then
                     valid = True
                 End If

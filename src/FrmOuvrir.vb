@@ -89,8 +89,8 @@ Public Class FrmOuvrir
 
     Private Sub btn_ouvrir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ouvrir.Click
         ' Each selected employee is opened in turn. With none selected nothing happens.
-        For Each temp In lst_emp.SelectedItems
-            fenPrincipal.ouvrirEmplo(CType(temp, employe))
+        For Each emploChoisi In lst_emp.SelectedItems
+            fenPrincipal.ouvrirEmplo(CType(emploChoisi, employe))
         Next
     End Sub
 

@@ -32,12 +32,12 @@ Public Class RptCommission2
 
         ' A separate instance, so setting zero decimals leaves deuxDigitFormat alone; 1234.56
         ' shows as "1 235".
-        Dim UnDigitFormat As New System.Globalization.CultureInfo("fr-CA")
-        UnDigitFormat.NumberFormat.NumberDecimalDigits = 0
+        Dim entierFormat As New System.Globalization.CultureInfo("fr-CA")
+        entierFormat.NumberFormat.NumberDecimalDigits = 0
 
         'Partie A
-        lblRep_MontantLigne7_E.Text = emplo.MontantLigne7_E.ToString("N", UnDigitFormat)
-        lblRep_MontantLigne9_E2.Text = emplo.MontantLigne9_E2.ToString("N", UnDigitFormat)
+        lblRep_MontantLigne7_E.Text = emplo.MontantLigne7_E.ToString("N", entierFormat)
+        lblRep_MontantLigne9_E2.Text = emplo.MontantLigne9_E2.ToString("N", entierFormat)
 
         'Partie B
         lblRep_DeductionLigne11_L.Text = emplo.DeductionLigne11_L.ToString("N", deuxDigitFormat)

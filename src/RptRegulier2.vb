@@ -45,12 +45,12 @@ Public Class RptRegulier2
     Private Sub ajusterInterface()
         ' Zero decimals, so amounts are rounded to whole units. For example, 1234.6 shows as "1
         ' 235" with the fr-CA group separator.
-        Dim monCulture As New Globalization.CultureInfo("fr-CA")
-        monCulture.NumberFormat.NumberDecimalDigits = 0
+        Dim entierFormat As New Globalization.CultureInfo("fr-CA")
+        entierFormat.NumberFormat.NumberDecimalDigits = 0
 
         '/*afficher les valeurs dans la fiche d'impression*/
-        lblRep_MontantLigne7_E.Text = emplo.MontantLigne7_E.ToString("N", monCulture)
-        lblRep_MontantLigne9_E2.Text = emplo.MontantLigne9_E2.ToString("N", monCulture)
+        lblRep_MontantLigne7_E.Text = emplo.MontantLigne7_E.ToString("N", entierFormat)
+        lblRep_MontantLigne9_E2.Text = emplo.MontantLigne9_E2.ToString("N", entierFormat)
 
 
         lblRep_CreditAnnuelMRQ_K1.Text = emplo.CreditAnnuelMRQ_K1.ToString("N", deuxDigitFormat)
@@ -130,23 +130,23 @@ Public Class RptRegulier2
         ' right edge. For example, a neighbour at X=10 with width 120 puts the next label at
         ' X=127. Keep each pair in this order, since the second label reads the X just assigned to
         ' the first.
-        Dim LIGNE_X As Integer
-        LIGNE_X = lbl_formDebut1.Location.X + lbl_formDebut1.Size.Width - 3
-        lbl_avant1.Location = New Point(LIGNE_X, lbl_avant1.Location.Y)
-        LIGNE_X = lbl_avant1.Location.X + lbl_avant1.Size.Width - 3
-        lbl_formFin1.Location = New Point(LIGNE_X, lbl_formFin1.Location.Y)
-        LIGNE_X = lbl_formDebut2.Location.X + lbl_formDebut2.Size.Width - 3
-        lbl_apres1.Location = New Point(LIGNE_X, lbl_apres1.Location.Y)
-        LIGNE_X = lbl_apres1.Location.X + lbl_apres1.Size.Width - 3
-        lbl_formFin2.Location = New Point(LIGNE_X, lbl_formFin2.Location.Y)
-        LIGNE_X = lbl_creditDebut1.Location.X + lbl_creditDebut1.Size.Width - 3
-        lbl_avant2.Location = New Point(LIGNE_X, lbl_avant2.Location.Y)
-        LIGNE_X = lbl_avant2.Location.X + lbl_avant2.Size.Width - 3
-        lbl_creditFin1.Location = New Point(LIGNE_X, lbl_creditFin1.Location.Y)
-        LIGNE_X = lbl_creditDebut2.Location.X + lbl_creditDebut2.Size.Width - 3
-        lbl_apres2.Location = New Point(LIGNE_X, lbl_apres2.Location.Y)
-        LIGNE_X = lbl_apres2.Location.X + lbl_apres2.Size.Width - 3
-        lbl_creditFin2.Location = New Point(LIGNE_X, lbl_creditFin2.Location.Y)
+        Dim positionX As Integer
+        positionX = lbl_formDebut1.Location.X + lbl_formDebut1.Size.Width - 3
+        lbl_avant1.Location = New Point(positionX, lbl_avant1.Location.Y)
+        positionX = lbl_avant1.Location.X + lbl_avant1.Size.Width - 3
+        lbl_formFin1.Location = New Point(positionX, lbl_formFin1.Location.Y)
+        positionX = lbl_formDebut2.Location.X + lbl_formDebut2.Size.Width - 3
+        lbl_apres1.Location = New Point(positionX, lbl_apres1.Location.Y)
+        positionX = lbl_apres1.Location.X + lbl_apres1.Size.Width - 3
+        lbl_formFin2.Location = New Point(positionX, lbl_formFin2.Location.Y)
+        positionX = lbl_creditDebut1.Location.X + lbl_creditDebut1.Size.Width - 3
+        lbl_avant2.Location = New Point(positionX, lbl_avant2.Location.Y)
+        positionX = lbl_avant2.Location.X + lbl_avant2.Size.Width - 3
+        lbl_creditFin1.Location = New Point(positionX, lbl_creditFin1.Location.Y)
+        positionX = lbl_creditDebut2.Location.X + lbl_creditDebut2.Size.Width - 3
+        lbl_apres2.Location = New Point(positionX, lbl_apres2.Location.Y)
+        positionX = lbl_apres2.Location.X + lbl_apres2.Size.Width - 3
+        lbl_creditFin2.Location = New Point(positionX, lbl_creditFin2.Location.Y)
 
 
     End Sub

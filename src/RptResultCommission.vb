@@ -51,7 +51,7 @@ Public Class RptResultCommission
         RaiseEvent ChangementDeFocus(False)
     End Sub
 
-    Private Sub RptCommission_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RptResultCommission_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The title is also set by loadChampNonRef, so it is correct both before showing and after
         ' a language change.
         Me.Text = RM.GetString("Me.Text") & emplo.Nom
@@ -63,10 +63,10 @@ Public Class RptResultCommission
                             ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PD.PrintPage
         ' Draws the whole form as one image at the page origin. HasMorePages is never set, so the
         ' output is always a single page.
-        Dim bit As New Bitmap(Me.Width, Me.Height)
-        Me.DrawToBitmap(bit, New Rectangle(0, 0, bit.Width, bit.Height))
-        e.Graphics.DrawImage(bit, 0, 0)
-        bit.Dispose()
+        Dim imageForm As New Bitmap(Me.Width, Me.Height)
+        Me.DrawToBitmap(imageForm, New Rectangle(0, 0, imageForm.Width, imageForm.Height))
+        e.Graphics.DrawImage(imageForm, 0, 0)
+        imageForm.Dispose()
     End Sub
 
     Private Sub ajusterInterface()

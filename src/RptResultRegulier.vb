@@ -59,7 +59,7 @@ Public Class RptResultRegulier
         RaiseEvent afficherResultat(False)
     End Sub
 
-    Private Sub RptRegulier_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RptResultRegulier_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = RM.GetString("Me.Text") & emplo.Nom
         RaiseEvent afficherResultat(True)
     End Sub

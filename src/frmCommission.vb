@@ -135,12 +135,12 @@ Partial Public Class frmCommission
         loadChampNonRef()
     End Sub
 
-    Public Sub New(ByVal regEmployer As commission)
+    Public Sub New(ByVal comEmployer As commission)
         'Appel requis par le concepteur
         InitializeComponent()
         entierFormat.NumberFormat.NumberDecimalDigits = 0
         tabModif = New Hashtable
-        Me.employe = regEmployer
+        Me.employe = comEmployer
         ' Editing an existing record keeps the name fixed.
         txt_Nom.Enabled = False
         ' This constructor never sets DocEnregistrer, so an existing record opens with it at its
@@ -160,7 +160,7 @@ Partial Public Class frmCommission
 
     End Sub
 
-    Private Sub frmRegulier_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmCommission_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         txt_Nom.Select()
         tc_principal.SelectedIndex = 0
         ' F1 on this form opens this topic through the main window's shared help provider.
@@ -175,7 +175,7 @@ Partial Public Class frmCommission
     '**********************************VAR PRIVEES
     '------------FLAGS------------------
     Private rafraichir As Boolean = False
-    Private ancienTabControl As Integer = -1
+    Private ancienOnglet As Integer = -1
     Private boResultAff As Boolean = False
     Private refreshList As Boolean = False
     Private boNePasValider As Boolean = False

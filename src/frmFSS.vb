@@ -93,28 +93,28 @@ Public Class frmFSS
             fichierFSS.Load(CONFIG_FILE)
         End If
 
-        Dim masseSalarialList As XmlNodeList = fichierFSS.DocumentElement.GetElementsByTagName("FSS")
-        Dim masseSalarialNode As XmlNode
-        Dim masseSalarialChildNode As XmlNode
-        For Each masseSalarialNode In masseSalarialList
-            For Each masseSalarialChildNode In masseSalarialNode.ChildNodes
-                If masseSalarialChildNode.LocalName = "masseSalarialeFSS" Then
+        Dim sectionsFSS As XmlNodeList = fichierFSS.DocumentElement.GetElementsByTagName("FSS")
+        Dim sectionFSS As XmlNode
+        Dim champFSS As XmlNode
+        For Each sectionFSS In sectionsFSS
+            For Each champFSS In sectionFSS.ChildNodes
+                If champFSS.LocalName = "masseSalarialeFSS" Then
                     ' The stored amount always uses a comma decimal with no grouping, whatever the
                     ' current culture; "1 234 567,50" is written as "1234567,50". This is reached
                     ' only after validerFenFSS passed, so the text is never empty.
-                    masseSalarialChildNode.InnerText = CStr(masseSalarialeSaisie()).Replace(".", ",")
-                ElseIf masseSalarialChildNode.LocalName = "impositionFinDec" Then
+                    champFSS.InnerText = CStr(masseSalarialeSaisie()).Replace(".", ",")
+                ElseIf champFSS.LocalName = "impositionFinDec" Then
                     ' The loaded value is written back unchanged, as "True" or "False".
-                    masseSalarialChildNode.InnerText = impositionFinDec
+                    champFSS.InnerText = impositionFinDec
 
-                ElseIf masseSalarialChildNode.LocalName = "reducVerteFSS_IW" Then
+                ElseIf champFSS.LocalName = "reducVerteFSS_IW" Then
 
-                    masseSalarialChildNode.InnerText = CStr(cb_reducVerteFSS_IW.Checked)
+                    champFSS.InnerText = CStr(cb_reducVerteFSS_IW.Checked)
                 End If
 
                 ' Any child left empty, handled or not, is written as "0".
-                If masseSalarialChildNode.InnerText = "" Then
-                    masseSalarialChildNode.InnerText = 0
+                If champFSS.InnerText = "" Then
+                    champFSS.InnerText = 0
                 End If
             Next
         Next
@@ -256,7 +256,7 @@ Public Class frmFSS
         '############ DEBUT de Validation des touches seulements numériques ############
         'Créer deux variables booléene, une pour connaître la validité du caractère
         'entré, l'autre pour savoir si un séparateur décimal a déjà été entré
-        Dim bCharAValider As Boolean = False
+        Dim bCharInvalide As Boolean = False
         Dim bSeparateurdejaPresent As Boolean = False
 
         'Vérifier si la touche entrée est un chiffre ou non
@@ -265,7 +265,7 @@ Public Class frmFSS
                 And Microsoft.VisualBasic.Asc(e.KeyChar) <> 8 _
                 And Microsoft.VisualBasic.Asc(e.KeyChar) <> 46 _
                 And Microsoft.VisualBasic.Asc(e.KeyChar) <> 32 _
-                And Microsoft.VisualBasic.Asc(e.KeyChar) <> 44 Then bCharAValider = True
+                And Microsoft.VisualBasic.Asc(e.KeyChar) <> 44 Then bCharInvalide = True
 
         'Vérifier si la touche "." est pressée, dans ce cas, le convertir
         If Microsoft.VisualBasic.Asc(e.KeyChar) = 46 Then
@@ -279,8 +279,8 @@ Public Class frmFSS
         'Vérifier s'il y a un <,> dans le TB
         If lPosition <> 0 Then bSeparateurdejaPresent = True
 
-        If bSeparateurdejaPresent = True And bCharAValider = False Then
-            bCharAValider = False
+        If bSeparateurdejaPresent = True And bCharInvalide = False Then
+            bCharInvalide = False
         End If
 
         'L'utilisateur presse le séparateur décimal mais la zone de texte
@@ -288,21 +288,21 @@ Public Class frmFSS
         'un autre
         If lPosition <> 0 And Microsoft.VisualBasic.Asc(e.KeyChar) = 44 Or _
         Microsoft.VisualBasic.Asc(e.KeyChar) = 46 Then       'Ou un "."
-            bCharAValider = True
+            bCharInvalide = True
         End If
 
 
         ' The length cap only applies while the box holds no comma: at 9 characters a tenth digit
         ' or space is refused, but backspace and a separator still pass. After formatting the text
         ' always ends in ",00", so the cap no longer applies.
-        If (CType(sender, System.Windows.Forms.TextBox).Text.Length + 1) > 9 And bCharAValider = False _
+        If (CType(sender, System.Windows.Forms.TextBox).Text.Length + 1) > 9 And bCharInvalide = False _
                 And Microsoft.VisualBasic.Asc(e.KeyChar) <> 8 And Microsoft.VisualBasic.Asc(e.KeyChar) <> 46 And _
                 Microsoft.VisualBasic.Asc(e.KeyChar) <> 44 And bSeparateurdejaPresent = False Then
-            bCharAValider = True
+            bCharInvalide = True
         End If
 
         'Et finalement, si l'utilisateur a pressé un caractère invalide
-        If bCharAValider = True Then
+        If bCharInvalide = True Then
             e.Handled = True
         Else
             e.Handled = False

@@ -168,11 +168,11 @@ Public Class frmMain
 
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ptrSec As IntPtr
-        Dim ptrNext As Integer
+        Dim proprietaireInitial As Integer
 
         ' A named mutex is created for this year and version. Its handle is not kept and nothing
         ' here reads the result.
-        CreateMutex(ptrSec, ptrNext, "WinRAS_" & Taux.anneeImposition & "." & Taux.version.ToString("D2"))
+        CreateMutex(ptrSec, proprietaireInitial, "WinRAS_" & Taux.anneeImposition & "." & Taux.version.ToString("D2"))
         Me.RafraichirDernierEmploOuvert()
 
         ' With no saved FSS section, frmFSS opens as a child. Its FenFSSFermer is routed to the
@@ -287,7 +287,7 @@ Public Class frmMain
     Private Sub RafraichirDernierEmploOuvert()
         Dim index As Integer = 1
         Dim listeEmplo As Generic.List(Of String) = outilXML.lireTousDernierEmplo()
-        Dim dernierEmploOuvert As System.Windows.Forms.ToolStripMenuItem
+        Dim itemDernierEmplo As System.Windows.Forms.ToolStripMenuItem
 
         ' The designer puts 16 fixed items in FileMenu, with the separator before Exit at index 14
         ' and Exit at index 15. Each refresh inserts a new separator at 14 and the names from 15
@@ -305,13 +305,13 @@ Public Class frmMain
         ' Item text is "n - name", numbered from 1. OuvrirDernierEmploOuvertHandler takes the name
         ' back out of this text.
         For Each emploNom As String In listeEmplo
-            dernierEmploOuvert = New System.Windows.Forms.ToolStripMenuItem()
-            dernierEmploOuvert.Text = CStr(index) & " - " & emploNom
+            itemDernierEmplo = New System.Windows.Forms.ToolStripMenuItem()
+            itemDernierEmplo.Text = CStr(index) & " - " & emploNom
 
 
-            AddHandler dernierEmploOuvert.Click, AddressOf Me.OuvrirDernierEmploOuvertHandler
+            AddHandler itemDernierEmplo.Click, AddressOf Me.OuvrirDernierEmploOuvertHandler
 
-            Me.FileMenu.DropDownItems.Insert(14 + index, dernierEmploOuvert)
+            Me.FileMenu.DropDownItems.Insert(14 + index, itemDernierEmplo)
             index += 1
         Next
 
@@ -833,7 +833,7 @@ Public Class frmMain
 
     Private Sub ImporterLesFichesDeCalculDesEmployésToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImporterLesFichesDeCalculDesEmployesToolStripMenuItem.Click
 
-        Dim OpenFileDialog1 As New System.Windows.Forms.OpenFileDialog
+        Dim dialogueImporter As New System.Windows.Forms.OpenFileDialog
         ' These checks only choose the starting folder of the dialog: WinRAS_2017.01 first, then
         ' WinRAS_2016.07, then the current version folder. The user can still pick any file.
         Dim rep As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\WinRAS_2017.01\"
@@ -848,17 +848,17 @@ Public Class frmMain
             End If
         End If
 
-        OpenFileDialog1.DefaultExt = "XML"
-        OpenFileDialog1.Multiselect = False
-        OpenFileDialog1.InitialDirectory = rep
-        OpenFileDialog1.FileName = "Emplo_WinRAS.XML"
-        OpenFileDialog1.Filter = RMmain.GetString("OpenFileDialog.Filter")
+        dialogueImporter.DefaultExt = "XML"
+        dialogueImporter.Multiselect = False
+        dialogueImporter.InitialDirectory = rep
+        dialogueImporter.FileName = "Emplo_WinRAS.XML"
+        dialogueImporter.Filter = RMmain.GetString("OpenFileDialog.Filter")
 
 
         ' Any result other than Cancel imports the chosen file.
-        If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.Cancel Then
+        If dialogueImporter.ShowDialog() <> System.Windows.Forms.DialogResult.Cancel Then
 
-            outilXML.ImporterTousEmploye(OpenFileDialog1.FileName, Me)
+            outilXML.ImporterTousEmploye(dialogueImporter.FileName, Me)
 
         End If
 

@@ -119,10 +119,10 @@ Partial Public Class frmRegulier
         gb_credit.Text = RM.GetString("gb_credit.Text")                 'Groupbox Lignes 30 à 43 - Crédits
 
         ' Items.Clear resets SelectedIndex to -1, so the choice is kept here and put back once the
-        ' list is rebuilt. If nothing was selected, tindex is -1 and the list stays unselected.
-        Dim tindex As Integer = cob_PeriodePaie_P.SelectedIndex
+        ' list is rebuilt. If nothing was selected, indexPeriodePaie is -1 and the list stays unselected.
+        Dim indexPeriodePaie As Integer = cob_PeriodePaie_P.SelectedIndex
         ' rafraichir: the list rebuild re-runs the period handlers, which would otherwise clear J, J1
-        ' and K1 (FrmRegulier.4.vb) and write the passing values to the record.
+        ' and K1 (frmRegulier.Validation.vb) and write the passing values to the record.
         rafraichir = True
         cob_PeriodePaie_P.Items.Clear()
 
@@ -140,9 +140,9 @@ Partial Public Class frmRegulier
         cob_PeriodePaie_P.Items.Add(RM.GetString("cob_PeriodePaie_P.Items8"))
         cob_PeriodePaie_P.Items.Add(RM.GetString("cob_PeriodePaie_P.Items9"))
         cob_PeriodePaie_P.Items.Add(RM.GetString("cob_PeriodePaie_P.Items10"))
-        ' This is only valid while tindex is -1 or below the eleven items just added. Adding or
+        ' This is only valid while indexPeriodePaie is -1 or below the eleven items just added. Adding or
         ' removing a key above changes which indexes are legal.
-        cob_PeriodePaie_P.SelectedIndex = tindex
+        cob_PeriodePaie_P.SelectedIndex = indexPeriodePaie
         rafraichir = False
 
         ' The checkbox text is set before loadChampNonRef, together with the other texts, so
@@ -178,46 +178,46 @@ Partial Public Class frmRegulier
         Text = RM.GetString("Me.Text") & If(Not txt_Nom.Text = "" And DocExistant, " - " & txt_Nom.Text, "") 'Changer le nom de la fenetre
 
         'Aligner les champs
-        Dim longeur As Integer
+        Dim positionX As Integer
         ' Each follower label starts 3 pixels before the right edge of the label it follows, so
         ' the two slightly overlap. Example: X = 10 and Width = 100 give 10 + 100 - 3 = 107.
-        longeur = lbl_formDebut1.Location.X + lbl_formDebut1.Size.Width - 3
-        lbl_avant1.Location = New Point(longeur, lbl_avant1.Location.Y)
+        positionX = lbl_formDebut1.Location.X + lbl_formDebut1.Size.Width - 3
+        lbl_avant1.Location = New Point(positionX, lbl_avant1.Location.Y)
         ' This uses lbl_avant1's position as just moved. The pair of moves must stay in this
         ' order, or lbl_formFin1 would be placed from the old position.
-        longeur = lbl_avant1.Location.X + lbl_avant1.Size.Width - 3
-        lbl_formFin1.Location = New Point(longeur, lbl_formFin1.Location.Y)
+        positionX = lbl_avant1.Location.X + lbl_avant1.Size.Width - 3
+        lbl_formFin1.Location = New Point(positionX, lbl_formFin1.Location.Y)
 
         ' Same chaining for the second line: lbl_apres1 follows lbl_formDebut2, then lbl_formFin2
         ' follows the moved lbl_apres1.
-        longeur = lbl_formDebut2.Location.X + lbl_formDebut2.Size.Width - 3
-        lbl_apres1.Location = New Point(longeur, lbl_apres1.Location.Y)
-        longeur = lbl_apres1.Location.X + lbl_apres1.Size.Width - 3
-        lbl_formFin2.Location = New Point(longeur, lbl_formFin2.Location.Y)
+        positionX = lbl_formDebut2.Location.X + lbl_formDebut2.Size.Width - 3
+        lbl_apres1.Location = New Point(positionX, lbl_apres1.Location.Y)
+        positionX = lbl_apres1.Location.X + lbl_apres1.Size.Width - 3
+        lbl_formFin2.Location = New Point(positionX, lbl_formFin2.Location.Y)
 
         ' Same chaining on the credit tab. Each middle label is moved before the closing label
         ' that is placed after it.
-        longeur = lbl_creditDebut1.Location.X + lbl_creditDebut1.Size.Width - 3
-        lbl_avant2.Location = New Point(longeur, lbl_avant2.Location.Y)
-        longeur = lbl_avant2.Location.X + lbl_avant2.Size.Width - 3
-        lbl_creditFin1.Location = New Point(longeur, lbl_creditFin1.Location.Y)
+        positionX = lbl_creditDebut1.Location.X + lbl_creditDebut1.Size.Width - 3
+        lbl_avant2.Location = New Point(positionX, lbl_avant2.Location.Y)
+        positionX = lbl_avant2.Location.X + lbl_avant2.Size.Width - 3
+        lbl_creditFin1.Location = New Point(positionX, lbl_creditFin1.Location.Y)
 
-        longeur = lbl_creditDebut2.Location.X + lbl_creditDebut2.Size.Width - 3
-        lbl_apres2.Location = New Point(longeur, lbl_apres2.Location.Y)
-        longeur = lbl_apres2.Location.X + lbl_apres2.Size.Width - 3
-        lbl_creditFin2.Location = New Point(longeur, lbl_creditFin2.Location.Y)
+        positionX = lbl_creditDebut2.Location.X + lbl_creditDebut2.Size.Width - 3
+        lbl_apres2.Location = New Point(positionX, lbl_apres2.Location.Y)
+        positionX = lbl_apres2.Location.X + lbl_apres2.Size.Width - 3
+        lbl_creditFin2.Location = New Point(positionX, lbl_creditFin2.Location.Y)
 
         ' The required-field markers each sit just after their own label. When a translated label
         ' gets wider or narrower, its marker moves with it instead of covering the text or leaving
         ' a gap.
-        longeur = lbl_nom.Location.X + lbl_nom.Size.Width - 3
-        lbl_champNom.Location = New Point(longeur, lbl_champNom.Location.Y)
-        longeur = lbl_nbPaie.Location.X + lbl_nbPaie.Size.Width - 3
-        lbl_champNbPerPaie.Location = New Point(longeur, lbl_champNbPerPaie.Location.Y)
-        longeur = lbl_numPerPaie.Location.X + lbl_numPerPaie.Size.Width - 3
-        lbl_champPerPaie.Location = New Point(longeur, lbl_champPerPaie.Location.Y)
-        longeur = lbl_salaire.Location.X + lbl_salaire.Size.Width - 3
-        lbl_champSalaire.Location = New Point(longeur, lbl_champSalaire.Location.Y)
+        positionX = lbl_nom.Location.X + lbl_nom.Size.Width - 3
+        lbl_champNom.Location = New Point(positionX, lbl_champNom.Location.Y)
+        positionX = lbl_nbPaie.Location.X + lbl_nbPaie.Size.Width - 3
+        lbl_champNbPerPaie.Location = New Point(positionX, lbl_champNbPerPaie.Location.Y)
+        positionX = lbl_numPerPaie.Location.X + lbl_numPerPaie.Size.Width - 3
+        lbl_champPerPaie.Location = New Point(positionX, lbl_champPerPaie.Location.Y)
+        positionX = lbl_salaire.Location.X + lbl_salaire.Size.Width - 3
+        lbl_champSalaire.Location = New Point(positionX, lbl_champSalaire.Location.Y)
     End Sub
     ''' <summary>
     ''' One handler serves all five help links on the tabs. Each link sends F1 instead of opening

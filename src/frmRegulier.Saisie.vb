@@ -18,7 +18,7 @@ Partial Public Class frmRegulier
     ''' then leave the record and tabModif alone.
     ''' </summary>
     Private rafraichir As Boolean = False
-    Private ancienTabControl As Integer = -1
+    Private ancienOnglet As Integer = -1
     Private boResultAff As Boolean = False
     Private refreshList As Boolean = False
     Private boNePasValider As Boolean = False
@@ -718,7 +718,7 @@ Partial Public Class frmRegulier
     ''' <param name="sender">L'objet appellant cette sub</param>
     ''' <param name="e">Le texte de la maskedTexBox</param>
     ''' <remarks></remarks>
-    Private Sub txt_NAS_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_NAS.Leave
+    Private Sub txt_NAS_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_NAS.Leave
         ' This runs on Leave, not on each keystroke. An empty box means no NAS and is stored as 0.
         Dim vPropertyValue As Decimal = employe.NAS
         Dim vTextValue As Decimal

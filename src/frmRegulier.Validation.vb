@@ -135,8 +135,8 @@ Partial Public Class frmRegulier
                 ' Worked example: for "123 456 782", 1 + 4 + 3 + 8 + 5 + 3 + 7 + 7 + 2 = 40, so
                 ' the number passes. Text positions 4 and 8 are never read, so any separator
                 ' character is accepted there.
-                Dim s As Integer = n0 + n1 + n2 + n4 + n5 + n6 + n8 + n9 + n10
-                If s Mod 10 = 0 Then Valider_NAS = True
+                Dim somme As Integer = n0 + n1 + n2 + n4 + n5 + n6 + n8 + n9 + n10
+                If somme Mod 10 = 0 Then Valider_NAS = True
             End If
         Catch ex As Exception
         End Try
@@ -163,7 +163,7 @@ Partial Public Class frmRegulier
         End Select
         ' Records the current tab so the Selecting handler knows which tab's checks apply when it
         ' is left.
-        ancienTabControl = tc_principal.SelectedIndex
+        ancienOnglet = tc_principal.SelectedIndex
     End Sub
 
     Private Sub tc_principal_Selecting(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles tc_principal.Selecting
@@ -173,17 +173,17 @@ Partial Public Class frmRegulier
         If Not boNePasValider Then
 
             ' Only tabs 0, 1 and 4 have checks when left; tabs 2 and 3 can always be left.
-            If ancienTabControl = 0 And tc_principal.SelectedIndex <> 0 Then
+            If ancienOnglet = 0 And tc_principal.SelectedIndex <> 0 Then
                 If Not validerGeneral() Then
                     e.Cancel = True 'validation
                 End If
 
-            ElseIf ancienTabControl = 1 And tc_principal.SelectedIndex <> 1 Then
+            ElseIf ancienOnglet = 1 And tc_principal.SelectedIndex <> 1 Then
                 If Not validerDeduction() Then
                     e.Cancel = True 'validation
                 End If
 
-            ElseIf ancienTabControl = 4 And tc_principal.SelectedIndex <> 4 Then
+            ElseIf ancienOnglet = 4 And tc_principal.SelectedIndex <> 4 Then
                 If Not validerGratification() Then
                     e.Cancel = True 'validation
                 End If
@@ -245,11 +245,11 @@ Partial Public Class frmRegulier
         Dim salReg As Decimal = If(txt_SalaireRegulier_G1.Text = "", 0D, Decimal.Parse(txt_SalaireRegulier_G1.Text, montantFormat))
         Dim avantImp As Decimal = If(txt_AvantagesImposables_G2.Text = "", 0D, Decimal.Parse(txt_AvantagesImposables_G2.Text, montantFormat))
         Dim revRetr As Decimal = If(txt_RevenusRetraite_G1r.Text = "", 0D, Decimal.Parse(txt_RevenusRetraite_G1r.Text, montantFormat))
-        Dim champ1 As Decimal = If(txt_SalaireNonadmissibleRRQ_EXS3.Text = "", 0D, Decimal.Parse(txt_SalaireNonadmissibleRRQ_EXS3.Text, montantFormat))
+        Dim salNonAdmissibleRRQ As Decimal = If(txt_SalaireNonadmissibleRRQ_EXS3.Text = "", 0D, Decimal.Parse(txt_SalaireNonadmissibleRRQ_EXS3.Text, montantFormat))
 
         ' The field is compared against regular salary + taxable benefits + retirement income. An
         ' empty field never fails.
-        If champ1 > salReg + avantImp + revRetr And txt_SalaireNonadmissibleRRQ_EXS3.Text <> "" Then
+        If salNonAdmissibleRRQ > salReg + avantImp + revRetr And txt_SalaireNonadmissibleRRQ_EXS3.Text <> "" Then
             AfficherMessage(Me, "E26", "**Opt1**", "**Opt2**")
             boNePasValider = True
             RaiseEvent ErreurMessage(Me)
@@ -265,9 +265,9 @@ Partial Public Class frmRegulier
         Dim salReg As Decimal = If(txt_SalaireRegulier_G1.Text = "", 0D, Decimal.Parse(txt_SalaireRegulier_G1.Text, montantFormat))
         Dim avantImp As Decimal = If(txt_AvantagesImposables_G2.Text = "", 0D, Decimal.Parse(txt_AvantagesImposables_G2.Text, montantFormat))
         Dim revRetr As Decimal = If(txt_RevenusRetraite_G1r.Text = "", 0D, Decimal.Parse(txt_RevenusRetraite_G1r.Text, montantFormat))
-        Dim champ1 As Decimal = If(txt_SalaireNonadmissibleRQAP_EXS4.Text = "", 0D, Decimal.Parse(txt_SalaireNonadmissibleRQAP_EXS4.Text, montantFormat))
+        Dim salNonAdmissibleRQAP As Decimal = If(txt_SalaireNonadmissibleRQAP_EXS4.Text = "", 0D, Decimal.Parse(txt_SalaireNonadmissibleRQAP_EXS4.Text, montantFormat))
 
-        If champ1 > salReg + avantImp + revRetr And txt_SalaireNonadmissibleRQAP_EXS4.Text <> "" Then
+        If salNonAdmissibleRQAP > salReg + avantImp + revRetr And txt_SalaireNonadmissibleRQAP_EXS4.Text <> "" Then
             AfficherMessage(Me, "E27", "**Opt1**", "**Opt2**")
             boNePasValider = True
             RaiseEvent ErreurMessage(Me)
@@ -282,9 +282,9 @@ Partial Public Class frmRegulier
         Dim salReg As Decimal = If(txt_SalaireRegulier_G1.Text = "", 0D, Decimal.Parse(txt_SalaireRegulier_G1.Text, montantFormat))
         Dim avantImp As Decimal = If(txt_AvantagesImposables_G2.Text = "", 0D, Decimal.Parse(txt_AvantagesImposables_G2.Text, montantFormat))
         Dim revRetr As Decimal = If(txt_RevenusRetraite_G1r.Text = "", 0D, Decimal.Parse(txt_RevenusRetraite_G1r.Text, montantFormat))
-        Dim champ1 As Decimal = If(txt_RevenuNonAssujettisEmploi_EXH.Text = "", 0D, Decimal.Parse(txt_RevenuNonAssujettisEmploi_EXH.Text, montantFormat))
+        Dim revNonAssujettisEmploi As Decimal = If(txt_RevenuNonAssujettisEmploi_EXH.Text = "", 0D, Decimal.Parse(txt_RevenuNonAssujettisEmploi_EXH.Text, montantFormat))
 
-        If champ1 > salReg + avantImp + revRetr And txt_RevenuNonAssujettisEmploi_EXH.Text <> "" Then
+        If revNonAssujettisEmploi > salReg + avantImp + revRetr And txt_RevenuNonAssujettisEmploi_EXH.Text <> "" Then
             AfficherMessage(Me, "E25", "**Opt1**", "**Opt2**")
             boNePasValider = True
             RaiseEvent ErreurMessage(Me)
@@ -492,10 +492,10 @@ Partial Public Class frmRegulier
     Private Function validerDeduction() As Boolean
         Dim validationNOK As Boolean = False 'Variable qui indique que le champ n'est pas valide
 
-        Dim montantFTQ As Decimal = If(txt_MontantFondaction_Q1.Text = "", 0D, Decimal.Parse(txt_MontantFondaction_Q1.Text, montantFormat))
-        Dim montantFTQ1 As Decimal = If(txt_MontantFTQ_Q.Text = "", 0D, Decimal.Parse(txt_MontantFTQ_Q.Text, montantFormat))
+        Dim montantFondaction As Decimal = If(txt_MontantFondaction_Q1.Text = "", 0D, Decimal.Parse(txt_MontantFondaction_Q1.Text, montantFormat))
+        Dim montantFTQ As Decimal = If(txt_MontantFTQ_Q.Text = "", 0D, Decimal.Parse(txt_MontantFTQ_Q.Text, montantFormat))
 
-        If montantFTQ + montantFTQ1 > Taux.montMaxE42 Then
+        If montantFondaction + montantFTQ > Taux.montMaxE42 Then
             AfficherMessage(Me, "E42", "**Opt1**", "**Opt2**")
             validationNOK = True
         End If

@@ -183,13 +183,13 @@ Public Class outilXML
 
         End If
 
-        Dim xn1 As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("EMPLOYE")
-        For Each xnPerso As XmlNode In xn1
-            For Each xn2 As XmlNode In xnPerso.ChildNodes
-                If xn2.LocalName = "Nom" Then
+        Dim xnNoeuds As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("EMPLOYE")
+        For Each xnPerso As XmlNode In xnNoeuds
+            For Each xnEnfant As XmlNode In xnPerso.ChildNodes
+                If xnEnfant.LocalName = "Nom" Then
                     ' Names are compared without regard to case, and only the first matching
                     ' record is removed.
-                    If UCase(xn2.InnerText) = UCase(StrNom) Then
+                    If UCase(xnEnfant.InnerText) = UCase(StrNom) Then
                         persoTrouve = True
                         Exit For
                     End If
@@ -214,13 +214,13 @@ Public Class outilXML
                 persoTrouve = False
                 ' The recent list is searched in the document already held in memory. Only the
                 ' first matching NomDernierEmplo is removed, and the file is saved again.
-                xn1 = xmlEmploye.DocumentElement.GetElementsByTagName("DernierEmploye")
-                For Each xnliste As XmlNode In xn1
-                    For Each xn2 As XmlNode In xnliste.ChildNodes
-                        If xn2.LocalName = "NomDernierEmplo" Then
-                            If UCase(xn2.InnerText) = UCase(StrNom) Then
+                xnNoeuds = xmlEmploye.DocumentElement.GetElementsByTagName("DernierEmploye")
+                For Each xnliste As XmlNode In xnNoeuds
+                    For Each xnEnfant As XmlNode In xnliste.ChildNodes
+                        If xnEnfant.LocalName = "NomDernierEmplo" Then
+                            If UCase(xnEnfant.InnerText) = UCase(StrNom) Then
                                 persoTrouve = True
-                                xnliste.RemoveChild(xn2)
+                                xnliste.RemoveChild(xnEnfant)
                                 xmlEmploye.Save(Strfilename)
                                 Exit For
                             End If
@@ -375,8 +375,8 @@ Public Class outilXML
 
         End If
 
-        Dim xn1 As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("EMPLOYE")
-        For Each nodeEmploye As XmlNode In xn1
+        Dim xnEmployes As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("EMPLOYE")
+        For Each nodeEmploye As XmlNode In xnEmployes
             For Each nodeEnfant As XmlNode In nodeEmploye.ChildNodes
                 If nodeEnfant.LocalName = "Nom" Then
                     ' Case is ignored here, while lireEmploye, ModifierValeur and the add methods
@@ -413,8 +413,8 @@ Public Class outilXML
 
         End If
 
-        Dim xn1 As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("EMPLOYE")
-        For Each nodeEmploye As XmlNode In xn1
+        Dim xnEmployes As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("EMPLOYE")
+        For Each nodeEmploye As XmlNode In xnEmployes
             For Each nodeEnfant As XmlNode In nodeEmploye.ChildNodes
                 If nodeEnfant.LocalName = "Nom" Then
                     ' This is an exact comparison, case included. It returns an empty string when
@@ -449,31 +449,31 @@ Public Class outilXML
 
         Dim xmlEmploye As XmlDocument = New XmlDocument
         Dim boExist As Boolean = False
-        Dim boVraiFaux As Boolean = False
+        Dim boModifie As Boolean = False
         If Dir(Strfilename) <> "" Then
             xmlEmploye.Load(Strfilename)
         Else
             Throw New Exception("Le fichier d'enregistrement n'est pas trouvable")
         End If
 
-        Dim xn1 As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("EMPLOYE")
-        For Each xnPerso As XmlNode In xn1
+        Dim xnEmployes As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("EMPLOYE")
+        For Each xnPerso As XmlNode In xnEmployes
             boExist = False
-            For Each xn2 As XmlNode In xnPerso.ChildNodes
-                If xn2.LocalName = "Nom" Then
-                    If xn2.InnerText = strNom Then
+            For Each xnEnfant As XmlNode In xnPerso.ChildNodes
+                If xnEnfant.LocalName = "Nom" Then
+                    If xnEnfant.InnerText = strNom Then
                         boExist = True
                     End If
                 End If
                 ' An element is only looked for after Nom has been seen in this record, so an
                 ' element placed before Nom is not found and a new one is appended.
-                If boExist And xn2.LocalName = strElem Then
+                If boExist And xnEnfant.LocalName = strElem Then
 
                     ' Dots become commas so amounts stay in the fr-CA form the readers parse, e.g.
                     ' "1234.5" is stored as "1234,5". The replacement applies to every element,
                     ' including text fields.
-                    xn2.InnerText = strValue.Replace(".", ",")
-                    boVraiFaux = True
+                    xnEnfant.InnerText = strValue.Replace(".", ",")
+                    boModifie = True
                     Exit For
                 End If
 
@@ -481,20 +481,20 @@ Public Class outilXML
             ' When the record exists but lacks the element, the element is created. The function
             ' therefore returns True whenever the name matches, and False only when no record has
             ' that name.
-            If boExist And boVraiFaux = False Then
+            If boExist And boModifie = False Then
                 Dim xnValue As XmlElement = xmlEmploye.CreateElement(strElem)
                 xnValue.InnerText = strValue.Replace(".", ",")
                 xnPerso.AppendChild(xnValue)
-                boVraiFaux = True
+                boModifie = True
             End If
-            If boVraiFaux Then
+            If boModifie Then
                 xmlEmploye.Save(Strfilename)
                 Exit For
             End If
         Next
 
 
-        Return boVraiFaux
+        Return boModifie
 
     End Function
 
@@ -507,7 +507,7 @@ Public Class outilXML
     End Sub
 
 
-    Public Shared Function ajouterEmploye(ByVal strNom As String, ByVal strNAS As Decimal, ByVal boCat As Boolean, _
+    Public Shared Function ajouterEmploye(ByVal strNom As String, ByVal varNAS As Decimal, ByVal boCat As Boolean, _
     ByVal varP As Decimal, ByVal varPC As Decimal, ByVal varG1 As Decimal, ByVal varG2 As Decimal, _
     ByVal varEXS3 As Decimal, ByVal varA5 As Decimal, ByVal varEXS4 As Decimal, ByVal varA6 As Decimal, _
     ByVal varH As Decimal, ByVal varB As Decimal, ByVal varBC As Decimal, ByVal varE As Decimal, ByVal varJ As Decimal, _
@@ -526,10 +526,10 @@ Public Class outilXML
 
         ' Normally exactly one LISTEEMPLOYES element matches, so the body runs once. With none,
         ' nothing is written.
-        Dim xn1 As XmlNodeList = xmlEmploye.SelectNodes("//LISTEEMPLOYES")
-        For Each xn0 As XmlNode In xn1
+        Dim xnListeEmployes As XmlNodeList = xmlEmploye.SelectNodes("//LISTEEMPLOYES")
+        For Each xnListe As XmlNode In xnListeEmployes
             Dim xnEmployer As XmlElement = xmlEmploye.CreateElement("EMPLOYE")
-            xn1(0).AppendChild(xnEmployer)
+            xnListeEmployes(0).AppendChild(xnEmployer)
             Dim xnValue As XmlElement
 
             ' CStr on a Boolean gives "True" or "False", which the readers convert back with
@@ -542,7 +542,7 @@ Public Class outilXML
             xnEmployer.AppendChild(xnValue)
 
             xnValue = xmlEmploye.CreateElement("NAS")
-            xnValue.InnerText = CStr(strNAS)
+            xnValue.InnerText = CStr(varNAS)
             xnEmployer.AppendChild(xnValue)
 
             xnValue = xmlEmploye.CreateElement("PeriodePaie_P")
@@ -668,7 +668,7 @@ Public Class outilXML
             xnEmployer.AppendChild(xnValue)
 
 
-            ' When LISTEEMPLOYES is the root, as creeDocumentViergeXML makes it, xn1(0) is the
+            ' When LISTEEMPLOYES is the root, as creeDocumentViergeXML makes it, xnListeEmployes(0) is the
             ' DocumentElement. Appending the same node again moves it instead of copying it, so
             ' the record appears once, as the last child.
             xmlEmploye.DocumentElement.AppendChild(xnEmployer)
@@ -697,12 +697,12 @@ Public Class outilXML
 
         End If
 
-        Dim xn1 As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("EMPLOYE")
-        For Each xnPerso As XmlNode In xn1
+        Dim xnEmployes As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("EMPLOYE")
+        For Each xnPerso As XmlNode In xnEmployes
             boEmployerTrouve = False
-            For Each xn2 As XmlNode In xnPerso.ChildNodes
-                If xn2.LocalName = "Nom" Then
-                    If xn2.InnerText = strNom Then
+            For Each xnEnfant As XmlNode In xnPerso.ChildNodes
+                If xnEnfant.LocalName = "Nom" Then
+                    If xnEnfant.InnerText = strNom Then
                         boEmployerTrouve = True
                     End If
                 End If
@@ -827,12 +827,12 @@ Public Class outilXML
 
         End If
 
-        Dim xn1 As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("EMPLOYE")
-        For Each xnPerso As XmlNode In xn1
+        Dim xnEmployes As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("EMPLOYE")
+        For Each xnPerso As XmlNode In xnEmployes
             boEmployerTrouve = False
-            For Each xn2 As XmlNode In xnPerso.ChildNodes
-                If xn2.LocalName = "Nom" Then
-                    If xn2.InnerText = strNom Then
+            For Each xnEnfant As XmlNode In xnPerso.ChildNodes
+                If xnEnfant.LocalName = "Nom" Then
+                    If xnEnfant.InnerText = strNom Then
                         boEmployerTrouve = True
                     End If
 
@@ -937,7 +937,7 @@ Public Class outilXML
         Dim xmlEmploye As XmlDocument = New XmlDocument
 
         'S'assurer qu'il existe le noeud <DernierEmplo>
-        Dim xnPerso As XmlElement
+        Dim xnNouveauNom As XmlElement
         Dim boTrouver As Boolean = False
 
         ' creerSectionDernierEmplo saves its change itself, so the file loaded below already
@@ -953,31 +953,31 @@ Public Class outilXML
 
         End If
         'On vérifit si le nom de l'employé y existe deja, pour si oui le supprimer
-        Dim xn1 As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("NomDernierEmplo")
+        Dim xnNomsDerniers As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("NomDernierEmplo")
         ' An exact match is removed so that the name moves to the front instead of appearing
         ' twice.
-        For Each xn2 As XmlNode In xn1
-            If xn2.InnerText = emplo.Nom Then
+        For Each xnNom As XmlNode In xnNomsDerniers
+            If xnNom.InnerText = emplo.Nom Then
                 boTrouver = True
-                xn2.ParentNode.RemoveChild(xn2)
+                xnNom.ParentNode.RemoveChild(xnNom)
                 Exit For
             End If
         Next
         'Ajouter le nom en tête de la liste des derniers employés
-        xnPerso = xmlEmploye.CreateElement("NomDernierEmplo")
-        xnPerso.InnerText = emplo.Nom
+        xnNouveauNom = xmlEmploye.CreateElement("NomDernierEmplo")
+        xnNouveauNom.InnerText = emplo.Nom
 
         Dim xnSection As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("DernierEmploye")
         ' The newest name goes first, so the list reads from the most recently closed employee to
         ' the oldest.
-        xnSection(0).InsertBefore(xnPerso, xnSection(0).FirstChild)
+        xnSection(0).InsertBefore(xnNouveauNom, xnSection(0).FirstChild)
 
-        ' xn1 comes from GetElementsByTagName, and that list is live, so its Count already
+        ' xnNomsDerniers comes from GetElementsByTagName, and that list is live, so its Count already
         ' reflects the removal and the insertion above. The list is capped at five names. For
         ' example, with five names stored and a new one added, Count is 6 and the oldest entry,
         ' the last child, is dropped. Closing a name that is already listed removes it and then
         ' reinserts it, so Count stays the same.
-        If xn1.Count > 5 Then
+        If xnNomsDerniers.Count > 5 Then
             xnSection(0).RemoveChild(xnSection(0).LastChild)
         End If
         xmlEmploye.Save(Strfilename)
@@ -996,9 +996,9 @@ Public Class outilXML
             Throw New Exception("Le fichier d'employer n'est pas trouvable")
 
         End If
-        Dim xn1 As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("DernierEmploye")
+        Dim xnSections As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("DernierEmploye")
         ' True as soon as at least one DernierEmploye element exists anywhere in the document.
-        If xn1.Count > 0 Then
+        If xnSections.Count > 0 Then
             boPresence = True
         End If
         Return boPresence
@@ -1018,16 +1018,16 @@ Public Class outilXML
 
         End If
 
-        Dim xn1 As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("NomDernierEmplo")
+        Dim xnNomsDerniers As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("NomDernierEmplo")
 
-        For Each xn2 As XmlNode In xn1
+        For Each xnNom As XmlNode In xnNomsDerniers
             ' The old name must match exactly, case included. Only the first match is renamed, and
             ' the file is saved only when a match was found.
-            If xn2.InnerText = ancienNom Then
+            If xnNom.InnerText = ancienNom Then
                 boTrouver = True
             End If
             If boTrouver Then
-                xn2.InnerText = newNom
+                xnNom.InnerText = newNom
                 Exit For
             End If
         Next
@@ -1041,19 +1041,19 @@ Public Class outilXML
     Private Shared Sub creerSectionDernierEmplo()
         'S'assurer qu'il existe le noeud <DernierEmplo>
         Dim xmlEmploye As XmlDocument = New XmlDocument
-        Dim xnPerso As XmlElement
+        Dim xnSection As XmlElement
         If Dir(Strfilename) <> "" Then
             xmlEmploye.Load(Strfilename)
         Else
             Throw New Exception("Le fichier le employer n'est pas trouvable")
 
         End If
-        ' The root must be LISTEEMPLOYES. Otherwise xn1(0) has no node to insert into.
-        Dim xn1 As XmlNodeList = xmlEmploye.SelectNodes("//LISTEEMPLOYES")
-        xnPerso = xmlEmploye.CreateElement("DernierEmploye")
+        ' The root must be LISTEEMPLOYES. Otherwise xnListeEmployes(0) has no node to insert into.
+        Dim xnListeEmployes As XmlNodeList = xmlEmploye.SelectNodes("//LISTEEMPLOYES")
+        xnSection = xmlEmploye.CreateElement("DernierEmploye")
         ' The section is placed as the first child of the root, before the EMPLOYE records. The
         ' readers find records only through the EMPLOYE tag, so they skip it.
-        xn1(0).InsertBefore(xnPerso, xn1(0).FirstChild)
+        xnListeEmployes(0).InsertBefore(xnSection, xnListeEmployes(0).FirstChild)
         xmlEmploye.Save(Strfilename)
     End Sub
 
@@ -1074,11 +1074,11 @@ Public Class outilXML
             xmlEmploye.Load(Strfilename)
         End If
 
-        Dim xn1 As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("NomDernierEmplo")
-        For Each xn2 As XmlNode In xn1
+        Dim xnNomsDerniers As XmlNodeList = xmlEmploye.DocumentElement.GetElementsByTagName("NomDernierEmplo")
+        For Each xnNom As XmlNode In xnNomsDerniers
             ' Names come back in stored order, newest first, as ajouterDernierEmploFermer inserts
             ' them.
-            lstDernierEmplo.Add(xn2.InnerText)
+            lstDernierEmplo.Add(xnNom.InnerText)
         Next
 
         Return lstDernierEmplo
