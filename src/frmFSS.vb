@@ -206,7 +206,7 @@ Public Class frmFSS
 
         ' The reduction is allowed only below borne2FSS. Unticking it here fires CheckedChanged,
         ' which marks the form modified.
-        If (masseSalarialeSaisie() >= Taux.borne2FSS And cb_reducVerteFSS_IW.Checked) Then
+        If (masseSalariale >= Taux.borne2FSS And cb_reducVerteFSS_IW.Checked) Then
             GestionMessage.AfficherMessage(Me, "E71", CStr(Taux.borne2FSS), "**Opt2**")
             cb_reducVerteFSS_IW.Checked = False
             AuMoinsUneErreur = True
